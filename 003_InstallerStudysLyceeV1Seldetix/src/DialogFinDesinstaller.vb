@@ -1,0 +1,11 @@
+''' <summary>
+''' Enter triggers this too, since OK_Button is the AcceptButton.
+''' </summary>
+Public Class DialogFinDesinstaller
+
+    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
+        Me.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.Close()
+    End Sub
+
+End Class

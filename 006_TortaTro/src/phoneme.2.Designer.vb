@@ -1,0 +1,4 @@
+Partial Class phoneme
+    Inherits System.Windows.Forms.Form
+
+End Class
