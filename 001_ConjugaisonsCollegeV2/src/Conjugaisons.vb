@@ -59,13 +59,13 @@ Public Class Conjugaisons
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        InfoAuxiliaire1.Show()
+        InfoAuxiliaire.Show()
     End Sub
 
     ''' <summary>
     ''' Clicking the picture opens the credits window.
     ''' </summary>
     Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
-        Copyright.Show()
+        AboutBoxStudys.Show()
     End Sub
 End Class

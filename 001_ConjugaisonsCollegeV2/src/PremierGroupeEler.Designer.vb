@@ -216,7 +216,7 @@ Partial Class PremierGroupeEler
         Me.Verbes.BackColor = System.Drawing.SystemColors.Info
         Me.Verbes.Font = New System.Drawing.Font("Arial", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Verbes.FormattingEnabled = True
-        Me.Verbes.Items.AddRange(New Object() {"amonceler", "appeler", "atteler", "bosseler ", "botteler", "bourreler", "carreler", "chanceler    ", "craqueler", "dételer ", "écheveler", "ensorceler ", "ficeler  ", "jumeler", "pailleter", "rappeler ", "râteler", "renouveler "})
+        Me.Verbes.Items.AddRange(New Object() {"amonceler", "appeler", "atteler", "bosseler ", "botteler", "bourreler", "carreler", "chanceler    ", "craqueler", "dételer ", "écheveler", "ensorceler ", "ficeler  ", "jumeler", "rappeler ", "râteler", "renouveler "})
         Me.Verbes.Location = New System.Drawing.Point(474, 41)
         Me.Verbes.Name = "Verbes"
         Me.Verbes.Size = New System.Drawing.Size(200, 35)

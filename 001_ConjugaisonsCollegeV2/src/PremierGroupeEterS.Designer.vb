@@ -53,7 +53,7 @@ Partial Class PremierGroupeEterS
         Me.Verbes.BackColor = System.Drawing.SystemColors.Info
         Me.Verbes.Font = New System.Drawing.Font("Arial", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Verbes.FormattingEnabled = True
-        Me.Verbes.Items.AddRange(New Object() {"becqueter", "béqueter", "breveter", "briqueter", "cacheter   ", "caqueter ", "cliqueter   ", "colleter  ", "décacheter ", "déchiqueter", "décolleter", "étiqueter ", "empaqueter ", "feuilleter", "jeter", "pelleter ", "projeter ", "rejeter", "riveter", "voleter"})
+        Me.Verbes.Items.AddRange(New Object() {"becqueter", "béqueter", "breveter", "briqueter", "cacheter   ", "caqueter ", "cliqueter   ", "colleter  ", "décacheter ", "déchiqueter", "décolleter", "étiqueter ", "empaqueter ", "feuilleter", "jeter", "pailleter", "pelleter ", "projeter ", "rejeter", "riveter", "voleter"})
         Me.Verbes.Location = New System.Drawing.Point(537, 55)
         Me.Verbes.Name = "Verbes"
         Me.Verbes.Size = New System.Drawing.Size(200, 35)

@@ -445,7 +445,7 @@ Public Class PremierGroupeN
         Dim derniereLR As String = radical.Text.Substring(radical.Text.Length - 1)
         ' The last é becomes è when it is the second-last letter of the stem (céd gives cèd) or
         ' the third-last, unless the stem ends in i (célébr gives célèbr).
-        If (place = radical.Text.Length - 2) Or (place = radical.Text.Length - 3 And derniereLR <> "i") Then
+        If place >= 0 And ((place = radical.Text.Length - 2) Or (place = radical.Text.Length - 3 And derniereLR <> "i")) Then
             ' radical se terminant par "é"
             radi1 = radical.Text.Substring(0, place) & "è" & radical.Text.Substring(place + 1)
         Else

@@ -223,7 +223,7 @@ Public Class PremierGroupeNS
         lettre = radical.Text.Substring(radical.Text.Length - 1)
         ' Example: "céder" gives radical "céd" with é at index 1 = 3 - 2, so radi1 = "cèd".
         ' "célébrer" gives "célébr" with é at 3 = 6 - 3 and last letter "r", so radi1 = "célèbr".
-        If epa = radical.Text.Length - 2 Or (epa = radical.Text.Length - 3 And lettre <> "i") Then
+        If epa >= 0 And (epa = radical.Text.Length - 2 Or (epa = radical.Text.Length - 3 And lettre <> "i")) Then
             'radi1 est donc le radical mis à la bonne accentuation cas d'une consonne seulement comme pour céder :duquel on déduit cède ; céderais etc...
             radi1 = radical.Text.Substring(0, epa) & "è" & radical.Text.Substring(epa + 1)
         Else

@@ -281,6 +281,7 @@ Public Class TroisiemeAsseoir
 
     Private Sub Verbes_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Verbes.SelectedIndexChanged
         infinitif.Text = Verbes.SelectedItem.ToString
+        Aconjuguer = infinitif.Text
         ' Dropping the last 4 letters gives the stem: "asseoir" gives "ass" and "rasseoir" gives
         ' "rass". The participle is then "assis" or "rassis".
         radical.Text = infinitif.Text.Substring(0, Len(infinitif.Text) - 4)

@@ -262,6 +262,7 @@ Public Class TroisiemeAsseoir2
 
     Private Sub Verbes_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Verbes.SelectedIndexChanged
         infinitif.Text = Verbes.SelectedItem.ToString
+        Aconjuguer = infinitif.Text
         ' Drops the four-letter ending "eoir". For example, "rasseoir" gives radical "rass" and
         ' participle "rassis".
         radical.Text = infinitif.Text.Substring(0, Len(infinitif.Text) - 4)
@@ -271,7 +272,7 @@ Public Class TroisiemeAsseoir2
 
     Private Sub TroisiemeAsseoir2_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         ' This runs on every activation, so coming back to this window reloads the verb from
-        ' Aconjuguer and replaces any choice made in the list.
+        ' Aconjuguer, where the list stores its choice.
         infinitif.Text = Aconjuguer
         Aconjuguer = infinitif.Text
         radical.Text = infinitif.Text.Substring(0, Len(infinitif.Text) - 4)

@@ -307,6 +307,7 @@ Public Class TroisiemeCouvrirS
     ''' </summary>
     Private Sub Verbes_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Verbes.SelectedIndexChanged
         infinitif.Text = Verbes.SelectedItem.ToString
+        Aconjuguer = infinitif.Text
         ' An infinitive shorter than 3 characters makes Substring throw.
         radical.Text = infinitif.Text.Substring(0, Len(infinitif.Text) - 3)
         participe.Text = radical.Text & "ert"
@@ -315,8 +316,8 @@ Public Class TroisiemeCouvrirS
 
     ''' <summary>
     ''' Activated fires each time the form becomes active again, so this puts Aconjuguer back in
-    ''' infinitif and recomputes the radical, the participle and premiereL, replacing any verb
-    ''' picked in Verbes.
+    ''' infinitif and recomputes the radical, the participle and premiereL; Verbes stores its
+    ''' choice in Aconjuguer.
     ''' </summary>
     Private Sub TroisiemeCouvrirS_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         infinitif.Text = Aconjuguer

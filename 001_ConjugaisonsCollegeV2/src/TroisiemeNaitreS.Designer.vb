@@ -271,7 +271,7 @@ Partial Class TroisiemeNaitreS
         Me.Location = New System.Drawing.Point(415, 5)
         Me.Name = "TroisiemeNaitreS"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
-        Me.Text = "Verbes du troisième groupe : Absoudre (subjonctif et conditionnel)"
+        Me.Text = "Verbes du troisième groupe : Naître (subjonctif et conditionnel)"
         Me.GroupBox2.ResumeLayout(False)
         Me.GroupBox1.ResumeLayout(False)
         Me.ResumeLayout(False)

@@ -271,7 +271,7 @@ Partial Class TroisiemeSuivreS
         Me.Location = New System.Drawing.Point(415, 5)
         Me.Name = "TroisiemeSuivreS"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
-        Me.Text = "Verbes du troisième groupe : Absoudre (subjonctif et conditionnel)"
+        Me.Text = "Verbes du troisième groupe : Suivre (subjonctif et conditionnel)"
         Me.GroupBox2.ResumeLayout(False)
         Me.GroupBox1.ResumeLayout(False)
         Me.ResumeLayout(False)

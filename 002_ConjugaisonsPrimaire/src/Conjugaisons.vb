@@ -66,6 +66,6 @@ Public Class Conjugaisons
     ''' Modal, unlike every other button here: the menu stays blocked until the about box is closed.
     ''' </summary>
     Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
-        AboutBox1.ShowDialog()
+        AboutBoxStudys.ShowDialog()
     End Sub
 End Class

@@ -136,7 +136,7 @@ Partial Class AboutBoxStudys
         '
         'LogoPictureBox
         '
-        Me.LogoPictureBox.Image = Global.InstallerStudysLyceeV1Seldetix.My.Resources.Resources.bug_48
+        Me.LogoPictureBox.Image = My.Resources.Resources.bug_48
         Me.LogoPictureBox.Location = New System.Drawing.Point(3, 71)
         Me.LogoPictureBox.Name = "LogoPictureBox"
         Me.TableLayoutPanel.SetRowSpan(Me.LogoPictureBox, 6)

@@ -109,7 +109,7 @@ Partial Class DesinstallerStudys
         '
         'PictureBox1
         '
-        Me.PictureBox1.Image = Global.InstallerStudysLyceeV1Seldetix.My.Resources.Resources.bug_48
+        Me.PictureBox1.Image = My.Resources.Resources.bug_48
         Me.PictureBox1.Location = New System.Drawing.Point(397, 97)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(52, 55)

@@ -20,15 +20,14 @@ Public Class DesinstallerStudys
         Dim CheminComplet As String
         Dim path As String
 
-        UserName = Environment.UserName
-        pathVersion = "C:\Users\" + UserName + "\AppData\Roaming\Microsoft\Templates"
+        pathVersion = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Microsoft", "Templates")
         path = pathVersion
         ' Word 2007 keeps the add-on folder at the drive root; the other choices keep it inside
         ' the templates folder.
         If Word2007.Checked = True Then
             CheminComplet = "C:\StudysPlusLycee"
         Else
-            CheminComplet = pathVersion & "\StudysPlusLycee"
+            CheminComplet = IO.Path.Combine(pathVersion, "StudysPlusLycee")
         End If
 
 
@@ -39,17 +38,17 @@ Public Class DesinstallerStudys
         Dim directoryAffinitairePcNormal_DOTM As String
 
         directoryAffinitairePc = path
-        directoryAffinitairePcNormal_DOTM = directoryAffinitairePc & "\normal.dotm"
+        directoryAffinitairePcNormal_DOTM = IO.Path.Combine(directoryAffinitairePc, "normal.dotm")
 
         Try
 
             ' normal0.dotm is taken as the saved original template. The current normal.dotm is
             ' deleted first because RenameFile throws when the target name already exists.
-            If My.Computer.FileSystem.FileExists(path + "\normal0.dotm") Then
-                If My.Computer.FileSystem.FileExists(path + "\normal.dotm") Then
-                    My.Computer.FileSystem.DeleteFile(path + "\normal.dotm")
+            If My.Computer.FileSystem.FileExists(IO.Path.Combine(path, "normal0.dotm")) Then
+                If My.Computer.FileSystem.FileExists(IO.Path.Combine(path, "normal.dotm")) Then
+                    My.Computer.FileSystem.DeleteFile(IO.Path.Combine(path, "normal.dotm"))
                 End If
-                My.Computer.FileSystem.RenameFile(path & "\normal0.dotm", "normal.dotm")
+                My.Computer.FileSystem.RenameFile(IO.Path.Combine(path, "normal0.dotm"), "normal.dotm")
                 ' The add-on folder is removed only after the rename succeeds, so a failed restore
                 ' leaves it in place.
                 If My.Computer.FileSystem.DirectoryExists(CheminComplet) Then
@@ -60,8 +59,8 @@ Public Class DesinstallerStudys
             Else
                 ' With no saved original, nothing is deleted unless the dialog returns OK.
                 If DialogMessage10.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-                    If My.Computer.FileSystem.FileExists(path + "\normal.dotm") Then
-                        My.Computer.FileSystem.DeleteFile(path + "\normal.dotm")
+                    If My.Computer.FileSystem.FileExists(IO.Path.Combine(path, "normal.dotm")) Then
+                        My.Computer.FileSystem.DeleteFile(IO.Path.Combine(path, "normal.dotm"))
                         If My.Computer.FileSystem.DirectoryExists(CheminComplet) Then
                             My.Computer.FileSystem.DeleteDirectory(CheminComplet, FileIO.DeleteDirectoryOption.DeleteAllContents)
                         End If

@@ -19,9 +19,9 @@ Public Class InstallerStudysLyceeV1Seldetix
         Dim nomZipWord2016SV As String = "studys_lycee2016sv"
         Dim templateExtension2016SV As String = "studys_Lycee2016SV.dotm"
 
-        Dim adresseInternet As String = "http://www.modeles-scolaires.example/uploads/5/5/8/5/55850567/"
-        Dim urlStudysVoice As String = "http://download.microsoft.com/download/4/0/D/40D6347A-AFA5-417D-A9BB-173D937BEED4/MSSpeech_TTS_fr-FR_Hortense.msi"
-        Dim urlStudysVoiceRuntime As String = "http://download.microsoft.com/download/A/6/4/A64012D6-D56F-4E58-85E3-531E56ABC0E6/x86_SpeechPlatformRuntime/SpeechPlatformRuntime.msi"
+        Dim adresseInternet As String = My.Settings.adresseInternet
+        Dim urlStudysVoice As String = My.Settings.urlStudysVoice
+        Dim urlStudysVoiceRuntime As String = My.Settings.urlStudysVoiceRuntime
         Dim nomStudysVoiceRuntime As String = "SpeechPlatformRuntime" & ".msi"
         Dim nomStudysVoice As String = "MSSpeech_TTS_fr-FR_Hortense" & ".msi"
 
@@ -31,15 +31,14 @@ Public Class InstallerStudysLyceeV1Seldetix
         Dim urlDeclaree As String
 
         Me.FolderBrowserDialog1 = New System.Windows.Forms.FolderBrowserDialog()
-        Dim executable As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().GetName().CodeBase)
-        indexSlash = executable.IndexOf("\")
-        nomProgramme = Mid(executable, indexSlash + 2, Len(executable))
+        Dim executable As String = Application.StartupPath
+        nomProgramme = executable
 
         '                                   NOM DU PROGRAMME
         '--------------------------------------------------------------------------------------------
         '   Permet de connaitre le nom du repertoire du programme
 
-        deleteDirectory = nomProgramme & "\" & "Temp"
+        deleteDirectory = IO.Path.Combine(nomProgramme, "Temp")
         cheminRepertoire = ""
 
 
@@ -51,9 +50,7 @@ Public Class InstallerStudysLyceeV1Seldetix
 
         '                             NOM DE L'UTILSATEUR 
         '-------------------------------------------------------------------------------------------------------
-        Dim utilisateur As String = Environment.UserName
-
-        repertoireVersionWord = "C:\Users\" & utilisateur & "\AppData\Roaming\Microsoft\Templates"
+        repertoireVersionWord = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Microsoft", "Templates")
 
         adresseWord = ""
         urlDeclaree = ""
@@ -94,7 +91,7 @@ Public Class InstallerStudysLyceeV1Seldetix
             If Me.FolderBrowserDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
                 repertoireExtraction = FolderBrowserDialog1.SelectedPath
-                cheminRepertoire = repertoireExtraction & "\" & adresseWord
+                cheminRepertoire = IO.Path.Combine(repertoireExtraction, adresseWord)
 
             Else
                 supprimerRepertoire(deleteDirectory)
@@ -107,7 +104,7 @@ Public Class InstallerStudysLyceeV1Seldetix
         Else
             Dim urlZip As String = adresseInternet & adresseWord & ".zip"
 
-            modeleWordPlus = deleteDirectory & "\" & adresseWord & ".zip"
+            modeleWordPlus = IO.Path.Combine(deleteDirectory, adresseWord & ".zip")
 
             If downLoad(urlZip, modeleWordPlus) = False Then
                 Exit Sub
@@ -120,11 +117,11 @@ Public Class InstallerStudysLyceeV1Seldetix
 
         End If
 
-        If My.Computer.FileSystem.DirectoryExists(repertoireExtraction & "\" & adresseWord) Then
-            supprimerRepertoire(repertoireExtraction & "\" & adresseWord)
+        If My.Computer.FileSystem.DirectoryExists(IO.Path.Combine(repertoireExtraction, adresseWord)) Then
+            supprimerRepertoire(IO.Path.Combine(repertoireExtraction, adresseWord))
         End If
         Try
-            System.IO.Compression.ZipFile.ExtractToDirectory(repertoireExtraction & "\" & adresseWord & ".zip", repertoireExtraction)
+            System.IO.Compression.ZipFile.ExtractToDirectory(IO.Path.Combine(repertoireExtraction, adresseWord & ".zip"), repertoireExtraction)
         Catch ex As Exception
             MessageBox.Show("Erreur lors de l'extraction de l'archive .zip : " & vbCrLf & ex.Message, "Erreur", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             supprimerRepertoire(deleteDirectory)
@@ -141,7 +138,7 @@ Public Class InstallerStudysLyceeV1Seldetix
                 If Me.Word2007.Checked = True Then
                     modeleWordPlus = "C:\StudysPlusLycee"
                 Else
-                    modeleWordPlus = cheminRepertoireTemplate & "\StudysPlusLycee"
+                    modeleWordPlus = IO.Path.Combine(cheminRepertoireTemplate, "StudysPlusLycee")
                 End If
                 repertoireTemplate = cheminRepertoireTemplate
 
@@ -158,7 +155,7 @@ Public Class InstallerStudysLyceeV1Seldetix
             If Me.Word2007.Checked = True Then
                 modeleWordPlus = "C:\StudysPlusLycee"
             Else
-                modeleWordPlus = repertoireVersionWord & "\StudysPlusLycee"
+                modeleWordPlus = IO.Path.Combine(repertoireVersionWord, "StudysPlusLycee")
             End If
 
 
@@ -171,24 +168,24 @@ Public Class InstallerStudysLyceeV1Seldetix
 
             End If
             My.Computer.FileSystem.CreateDirectory(modeleWordPlus)
-            My.Computer.FileSystem.CopyDirectory(repertoireExtraction & "\" & adresseWord & "\StudysPlusLycee", modeleWordPlus, True)
+            My.Computer.FileSystem.CopyDirectory(IO.Path.Combine(repertoireExtraction, adresseWord, "StudysPlusLycee"), modeleWordPlus, True)
 
             If Me.Automatique.Checked = True Then
                 DialogMessage4.ShowDialog()
-                Dim normalWordPlus As String = repertoireTemplate & "\normal.dotm"
+                Dim normalWordPlus As String = IO.Path.Combine(repertoireTemplate, "normal.dotm")
 
                 If My.Computer.FileSystem.FileExists(normalWordPlus) Then
-                    If My.Computer.FileSystem.FileExists(repertoireTemplate & "\normal0.dotm") = False Then
+                    If My.Computer.FileSystem.FileExists(IO.Path.Combine(repertoireTemplate, "normal0.dotm")) = False Then
                         My.Computer.FileSystem.RenameFile(normalWordPlus, "normal0.dotm")
                     Else
-                        My.Computer.FileSystem.DeleteFile(repertoireTemplate & "\normal.dotm")
+                        My.Computer.FileSystem.DeleteFile(IO.Path.Combine(repertoireTemplate, "normal.dotm"))
                     End If
                 End If
 
 
                 Try
-                    Dim repertoireNormal As String = repertoireTemplate & "\" & urlDeclaree
-                    Dim templateSource As String = repertoireExtraction & "\" & adresseWord & "\" & urlDeclaree
+                    Dim repertoireNormal As String = IO.Path.Combine(repertoireTemplate, urlDeclaree)
+                    Dim templateSource As String = IO.Path.Combine(repertoireExtraction, adresseWord, urlDeclaree)
                     My.Computer.FileSystem.CopyFile(templateSource, repertoireNormal, True)
 
                 Catch ex As Exception
@@ -200,8 +197,8 @@ Public Class InstallerStudysLyceeV1Seldetix
             Else
 
                 Try
-                    Dim repertoireNormal As String = repertoireTemplate & "\" & urlDeclaree
-                    Dim templateSource As String = repertoireExtraction & "\" & adresseWord & "\" & urlDeclaree
+                    Dim repertoireNormal As String = IO.Path.Combine(repertoireTemplate, urlDeclaree)
+                    Dim templateSource As String = IO.Path.Combine(repertoireExtraction, adresseWord, urlDeclaree)
                     My.Computer.FileSystem.CopyFile(templateSource, repertoireNormal, True)
 
                     Dim appLink As String
@@ -210,9 +207,9 @@ Public Class InstallerStudysLyceeV1Seldetix
                     Dim nomRaccourci As String
 
                     appLink = System.Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)
-                    nomRaccourci = urlDeclaree.Substring(0, urlDeclaree.Length - 4)
-                    shortcut = CType(wsh.CreateShortcut(appLink & "\" & nomRaccourci & ".lnk"), IWshRuntimeLibrary.IWshShortcut)
-                    shortcut.TargetPath = repertoireTemplate & "\" & urlDeclaree
+                    nomRaccourci = IO.Path.GetFileNameWithoutExtension(urlDeclaree)
+                    shortcut = CType(wsh.CreateShortcut(IO.Path.Combine(appLink, nomRaccourci & ".lnk")), IWshRuntimeLibrary.IWshShortcut)
+                    shortcut.TargetPath = IO.Path.Combine(repertoireTemplate, urlDeclaree)
                     shortcut.Save()
 
                 Catch ex As Exception
@@ -253,7 +250,7 @@ Public Class InstallerStudysLyceeV1Seldetix
                     If DialogMessage6.ShowDialog() = DialogResult.OK Then
 
 
-                        download = cheminRepertoireDownload & "\" & nomStudysVoiceRuntime
+                        download = IO.Path.Combine(cheminRepertoireDownload, nomStudysVoiceRuntime)
                         urlsoftware = urlStudysVoiceRuntime
 
                         If My.Computer.FileSystem.FileExists(download) Then
@@ -270,7 +267,7 @@ Public Class InstallerStudysLyceeV1Seldetix
                     If DialogMessage7.ShowDialog = DialogResult.OK Then
 
 
-                        download = cheminRepertoireDownload & "\" & nomStudysVoice
+                        download = IO.Path.Combine(cheminRepertoireDownload, nomStudysVoice)
                         urlsoftware = urlStudysVoice
 
                         If My.Computer.FileSystem.FileExists(download) Then

@@ -27,22 +27,20 @@ Public Class InstallerStudysV3Seldetix
         nomModeleStuCol2010sv = "studys_college2010sv"
         nomModeleStuCol2016sv = "studys_college2016sv"
 
-        URL = "http://telechargement.example/studys/"
-        urlFrStu = "http://download.microsoft.com/download/4/0/D/40D6347A-AFA5-417D-A9BB-173D937BEED4/MSSpeech_TTS_fr-FR_Hortense.msi"
-        urlSpeechRuntime = "http://download.microsoft.com/download/A/6/4/A64012D6-D56F-4E58-85E3-531E56ABC0E6/x86_SpeechPlatformRuntime/SpeechPlatformRuntime.msi"
+        URL = My.Settings.URL
+        urlFrStu = My.Settings.urlFrStu
+        urlSpeechRuntime = My.Settings.urlSpeechRuntime
         nomSpeechRuntime = "SpeechPlatformRuntime.msi"
         nomModelefrStu = "MSSpeech_TTS_fr-FR_Hortense.msi"
 
         FolderBrowserDialog1 = New FolderBrowserDialog
-        Dim position As Integer
         Dim modele, Fichier As String
 
 
         Dim cheminExe As String
-        cheminExe = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().GetName().CodeBase)
-        position = cheminExe.IndexOf("\")
-        modele = Mid(cheminExe, position + 2, Len(cheminExe))
-        dossier_tmp = modele & "\Temp"
+        cheminExe = Application.StartupPath
+        modele = cheminExe
+        dossier_tmp = IO.Path.Combine(modele, "Temp")
         dossier_zip = ""
 
         If My.Computer.FileSystem.DirectoryExists(dossier_tmp) Then
@@ -53,8 +51,8 @@ Public Class InstallerStudysV3Seldetix
 
         Dim username As String
         username = Environment.UserName
-        dossier2_install_defaut = "C:\Users\" & username & "\AppData\Roaming\Microsoft\Templates" ' pour mettre studysPlus par défaut
-        dossier_install_defaut = "C:\Users\" & username & "\AppData\Roaming\Microsoft\Word\STARTUP"
+        dossier2_install_defaut = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Microsoft", "Templates") ' pour mettre studysPlus par défaut
+        dossier_install_defaut = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Microsoft", "Word", "STARTUP")
 
         nomZip = ""
         nomZipZipe = ""
@@ -146,7 +144,7 @@ Public Class InstallerStudysV3Seldetix
             FolderBrowserDialog1.ShowNewFolderButton = False
             If FolderBrowserDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 repertoireModele = FolderBrowserDialog1.SelectedPath
-                dossier_zip = repertoireModele & "\" & nomZip
+                dossier_zip = IO.Path.Combine(repertoireModele, nomZip)
             Else
                 supprimerRepertoire(dossier_tmp)
                 MessageBox.Show("Arrêt de l'installation", "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -157,7 +155,7 @@ Public Class InstallerStudysV3Seldetix
 
             urlStudysSV = URL & nomZip & ".zip"
 
-            adressePrimaireSv = dossier_tmp & "\" & nomZip & ".zip"
+            adressePrimaireSv = IO.Path.Combine(dossier_tmp, nomZip & ".zip")
             If Not downLoad(urlStudysSV, adressePrimaireSv) Then
                 Exit Sub
             End If
@@ -168,11 +166,11 @@ Public Class InstallerStudysV3Seldetix
         ' lien : http://www.developpez.net/forums/d1202756/dotnet/langages/vb-net/vb-net-decompression-d-archives-zip/
         ' lien :  http://www.vbfrance.com/codes/EXTRAIRE-FICHIERS-ARCHIVES-ZIP-FRAMEWORK-NET_29278.aspx
 
-        If My.Computer.FileSystem.DirectoryExists(repertoireModele & "\" & nomZip) Then
-            supprimerRepertoire(repertoireModele & "\" & nomZip)
+        If My.Computer.FileSystem.DirectoryExists(IO.Path.Combine(repertoireModele, nomZip)) Then
+            supprimerRepertoire(IO.Path.Combine(repertoireModele, nomZip))
         End If
         Try
-            System.IO.Compression.ZipFile.ExtractToDirectory(repertoireModele & "\" & nomZip & ".zip", repertoireModele)
+            System.IO.Compression.ZipFile.ExtractToDirectory(IO.Path.Combine(repertoireModele, nomZip & ".zip"), repertoireModele)
         Catch ex As Exception
             MessageBox.Show("Erreur lors de l'extraction de l'archive .zip : " & vbCrLf & ex.Message, "Erreur", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             supprimerRepertoire(dossier_tmp)
@@ -188,7 +186,7 @@ Public Class InstallerStudysV3Seldetix
                 If Word2007.Checked Then
                     dossier2_install_defaut = "C:\StudysPlus"
                 Else
-                    dossier2_install_defaut = Fichier & "\StudysPlus"
+                    dossier2_install_defaut = IO.Path.Combine(Fichier, "StudysPlus")
                 End If
                 repertoireStarup = Fichier
 
@@ -202,7 +200,7 @@ Public Class InstallerStudysV3Seldetix
             If Word2007.Checked Then
                 dossier2_install_defaut = "C:\StudysPlus" ' C'est le choix car studys2007 ne peut pas s'installer au démarrage, d'où le choix du dossier templates.
             Else
-                dossier2_install_defaut = "C:\Users\" & username & "\AppData\Roaming\Microsoft\Templates" & "\StudysPlus" ' pour mettre studysPlus par défaut
+                dossier2_install_defaut = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Microsoft", "Templates", "StudysPlus") ' pour mettre studysPlus par défaut
             End If
         End If
 
@@ -214,15 +212,15 @@ Public Class InstallerStudysV3Seldetix
             End If
             My.Computer.FileSystem.CreateDirectory(dossier2_install_defaut)
 
-            My.Computer.FileSystem.CopyDirectory(repertoireModele & "\" & nomZip & "\StudysPlus", dossier2_install_defaut, True)
+            My.Computer.FileSystem.CopyDirectory(IO.Path.Combine(repertoireModele, nomZip, "StudysPlus"), dossier2_install_defaut, True)
             If Automatique.Checked Then ' installation automatique,le tutoriel est inséré à partir du dossier du modèle à installer.
-                nomLOFR = repertoireStarup & "\" & "studys_template.dotm"
+                nomLOFR = IO.Path.Combine(repertoireStarup, "studys_template.dotm")
                 Try
 
                     If My.Computer.FileSystem.FileExists(nomLOFR) Then
                         My.Computer.FileSystem.DeleteFile(nomLOFR)
                     End If
-                    downldLOFR = repertoireModele & "\" & nomZip & "\" & nomZipZipe
+                    downldLOFR = IO.Path.Combine(repertoireModele, nomZip, nomZipZipe)
 
                     My.Computer.FileSystem.CopyFile(downldLOFR, nomLOFR)
 
@@ -234,8 +232,8 @@ Public Class InstallerStudysV3Seldetix
             Else ' Installation manuelle. Installe le modèle à partir du dossier d'installation choisi par l'utilisateur
 
                 Try
-                    nomLOFR = repertoireStarup & "\" & nomZipZipe
-                    downldLOFR = repertoireModele & "\" & nomZip & "\" & nomZipZipe
+                    nomLOFR = IO.Path.Combine(repertoireStarup, nomZipZipe)
+                    downldLOFR = IO.Path.Combine(repertoireModele, nomZip, nomZipZipe)
                     My.Computer.FileSystem.CopyFile(downldLOFR, nomLOFR, True)
 
                     Dim wsh As IWshRuntimeLibrary.IWshShell_Class
@@ -245,8 +243,8 @@ Public Class InstallerStudysV3Seldetix
                     wsh = New IWshRuntimeLibrary.IWshShell_Class
                     Desktop = Environment.GetFolderPath(System.Environment.SpecialFolder.DesktopDirectory)
                     CleSansExt = System.IO.Path.GetFileNameWithoutExtension(nomZipZipe)
-                    shortCut = CType(wsh.CreateShortcut(Desktop & "\" & CleSansExt & ".lnk"), IWshRuntimeLibrary.IWshShortcut)
-                    shortCut.TargetPath = repertoireStarup & "\" & nomZipZipe
+                    shortCut = CType(wsh.CreateShortcut(IO.Path.Combine(Desktop, CleSansExt & ".lnk")), IWshRuntimeLibrary.IWshShortcut)
+                    shortCut.TargetPath = IO.Path.Combine(repertoireStarup, nomZipZipe)
                     shortCut.Save()
 
 
@@ -283,7 +281,7 @@ Public Class InstallerStudysV3Seldetix
                     End If
 
                     If DialogMessage6.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                        adressePrimaireSv = Fichier & "\" & nomSpeechRuntime
+                        adressePrimaireSv = IO.Path.Combine(Fichier, nomSpeechRuntime)
                         downldSpeechRuntime = urlSpeechRuntime
                         If My.Computer.FileSystem.FileExists(adressePrimaireSv) Then
                             My.Computer.FileSystem.DeleteFile(adressePrimaireSv)
@@ -297,7 +295,7 @@ Public Class InstallerStudysV3Seldetix
                     ' Installation du synthétiseur vocal
 
                     If DialogMessage7.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                        chemin = Fichier & "\" & nomModelefrStu
+                        chemin = IO.Path.Combine(Fichier, nomModelefrStu)
                         If My.Computer.FileSystem.FileExists(chemin) Then
                             My.Computer.FileSystem.DeleteFile(chemin)
                         End If

@@ -302,9 +302,8 @@ Module FonctionSon2
             traitementTL()
         End If
         If Phoneme2.CheckBoxMuette.Checked = True Then
-            ' Silent letters take their colour from the phoneme form's picker, so both screens use
-            ' one silent-letter colour.
-            traitementMuette(phoneme.CouleurMuette.BackColor)
+            ' Silent letters take the colour chosen on Phoneme2, which it stores in MuettesDefaut.
+            traitementMuette(MuettesDefaut)
         End If
         SyllabeCF = syllabeCachee
         ' The passes leave the caret at the last blend styled. When SyllabeCF is 1, it goes back

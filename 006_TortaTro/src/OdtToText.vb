@@ -46,7 +46,7 @@ Public Class OdtToText
     Dim nodes As XmlNodeList
     For Each node As XmlNode In nodeliste
       ' Text and other non-element nodes at this level are skipped; paragraph text comes from
-      ' InnerText below.
+      ' its children below.
       If node.NodeType = XmlNodeType.Element Then
         Select Case node.LocalName
           Case "p", "h" 'paragraphe, titre
@@ -58,10 +58,10 @@ Public Class OdtToText
                   Case "s" : text.Append(" ")
                   Case "tab" : text.Append(vbTab)
                   Case "a" : text.Append(n.InnerText.TrimEnd)
+                  Case Else : text.Append(n.InnerText)
                 End Select
               Next
             End If
-            text.Append(node.InnerText.TrimEnd)
             text.Append(Environment.NewLine)
           ' Any other element is searched for nested paragraphs. Reassigning nodeliste leaves the
           ' running loop on its original list.

@@ -3665,7 +3665,7 @@ namespace TablesAdditionV2
             {
                 speaker.SelectVoice(sSp);
                 i = 10;
-                foreach (var ctl in ctlTab.TabPages[index1].Controls)
+                foreach (var ctl in TabControl1.TabPages[TabControl1.SelectedIndex].Controls)
                 {
                     if (ctl is RichTextBox)
                     {

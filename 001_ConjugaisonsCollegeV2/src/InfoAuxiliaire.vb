@@ -1,0 +1,9 @@
+''' <summary>
+''' Says what the auxiliaries are.
+''' </summary>
+Public Class InfoAuxiliaire
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Me.Close()
+    End Sub
+End Class

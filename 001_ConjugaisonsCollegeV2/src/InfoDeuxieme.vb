@@ -1,0 +1,9 @@
+''' <summary>
+''' Says which verbs belong to the second group.
+''' </summary>
+Public Class InfoDeuxieme
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Me.Close()
+    End Sub
+End Class

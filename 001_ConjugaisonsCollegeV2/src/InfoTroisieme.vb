@@ -1,0 +1,9 @@
+''' <summary>
+''' Says which verbs belong to the third group.
+''' </summary>
+Public Class InfoTroisieme
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Me.Close()
+    End Sub
+End Class
