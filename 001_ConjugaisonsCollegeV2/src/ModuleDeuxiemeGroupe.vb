@@ -17,9 +17,10 @@ Module ModuleDeuxiemeGroupe
             verbe = verbe.Substring(3).Trim & "*"
         End If
         AconjuguerG2 = verbe
-        ' Already open, the form comes to the front so that its Activated handler reloads the verb.
+        ' Hidden and shown again, a form already open comes to the front and its Activated handler
+        ' reloads the verb.
+        DeuxiemeGroupeN.Hide()
         DeuxiemeGroupeN.Show()
-        DeuxiemeGroupeN.Activate()
     End Sub
 
 End Module

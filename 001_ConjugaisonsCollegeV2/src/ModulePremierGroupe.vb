@@ -27,11 +27,12 @@ Module ModulePremierGroupe
     End Sub
 
     ''' <summary>
-    ''' A form already open comes to the front, so that its Activated handler reloads the new verb.
+    ''' Hidden and shown again, a form already open comes to the front and is activated, so that its
+    ''' Activated handler reloads the new verb; some window managers refuse Activate from a program.
     ''' </summary>
     Private Sub Montrer(ByVal fenetre As Form)
+        fenetre.Hide()
         fenetre.Show()
-        fenetre.Activate()
     End Sub
 
 End Module

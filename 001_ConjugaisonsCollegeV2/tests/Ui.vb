@@ -56,11 +56,26 @@ Friend Module Ui
 
     ''' <summary>Lets the window manager and the forms' own events (Activated) run.</summary>
     Friend Sub Attendre()
-        Dim fin As Date = Now.AddMilliseconds(400)
+        Dim fin As Date = Now.AddMilliseconds(150)
         Do
             Application.DoEvents()
             Thread.Sleep(10)
         Loop While Now < fin
+    End Sub
+
+    ''' <summary>The open form of that name, or Nothing.</summary>
+    Friend Function Ouverte(ByVal nom As String) As Form
+        Return Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Name = nom)
+    End Function
+
+    ''' <summary>
+    ''' Brings a form to the front as a click on it would, and lets its Activated run. The window
+    ''' manager here refuses Activate from a program, but activates a window shown again.
+    ''' </summary>
+    Friend Sub Activer(ByVal f As Form)
+        f.Hide()
+        f.Show()
+        Attendre()
     End Sub
 
     ''' <summary>The conjugation box's text with every run of spaces and tabs made one space.</summary>

@@ -2,7 +2,6 @@ Imports System.Reflection
 Imports System.Text.RegularExpressions
 Imports System.Threading
 Imports System.Windows.Forms
-Imports Global.ConjugaisonsPrimaire
 Imports Xunit
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
@@ -89,6 +88,18 @@ Public Class MenuTests
     End Sub
 
     <Fact>
+    Public Sub VerbesParticuliersOuvrentLesModelesDuPremierGroupe()
+        SurFilUI(Sub()
+                     Menu().AutresVarbes.PerformClick()
+                     Ouverte(Of PremierGroupeAutres)().BoutonManger.PerformClick()
+                     Dim f As PremierGroupeGer = Ouverte(Of PremierGroupeGer)()
+                     Attendre(Function() f.infinitif.Text = "manger", "infinitif manger")
+                     f.present.PerformClick()
+                     Assert.Contains("nous mangeons", Lignes(f.Conjugaison))
+                 End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AutresVerbesOuvreLaListeAlphabetiqueEtLeModeleDuVerbeChoisi()
         SurFilUI(Sub()
                      Menu().AutresVerbes.PerformClick()
@@ -126,6 +137,18 @@ Public Class MenuTests
     End Sub
 
     <Fact>
+    Public Sub VerbesDuTroisiemeGroupeOuvrentLeModeleChoisi()
+        SurFilUI(Sub()
+                     Menu().TroisiemeCG.PerformClick()
+                     Ouverte(Of TroisiemeGroupeP)().BoutonVoir.PerformClick()
+                     Dim f As TroisiemeVoir = Ouverte(Of TroisiemeVoir)()
+                     Attendre(Function() f.infinitif.Text = "voir", "infinitif voir")
+                     f.present.PerformClick()
+                     Assert.Contains("je vois", Lignes(f.Conjugaison))
+                 End Sub)
+    End Sub
+
+    <Fact>
     Public Sub EtreOuvreLAuxiliaireEtre()
         SurFilUI(Sub()
                      Menu().Etre.PerformClick()
@@ -145,12 +168,29 @@ Public Class MenuTests
                  End Sub)
     End Sub
 
+    <Theory>
+    <InlineData("InfoP", GetType(InfoPremier))>
+    <InlineData("InfoD", GetType(InfoDeuxieme))>
+    <InlineData("InfoT", GetType(InfoTroisieme))>
+    <InlineData("InfoA", GetType(InfoAuxiliaire))>
+    Public Sub QuelsSontIlsOuvreLaFenetreDuGroupe(bouton As String, fenetre As Type)
+        SurFilUI(Sub()
+                     CType(Menu().Controls.Find(bouton, True).Single(), Button).PerformClick()
+                     Dim f As Form = Nothing
+                     Attendre(Function()
+                                  f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(o) o.GetType() Is fenetre)
+                                  Return f IsNot Nothing AndAlso f.Visible
+                              End Function, fenetre.Name & " ouverte")
+                     Assert.NotEmpty(f.Controls.Find("Label1", True).Single().Text)
+                 End Sub)
+    End Sub
+
     ''' <summary>The about box is modal: a timer answers it from inside ShowDialog.</summary>
     <Fact>
     Public Sub LImageOuvreLaBoiteAProposDeCeProgramme()
         SurFilUI(Sub()
                      Dim produit As String = Nothing, version As String = Nothing, logo As Object = Nothing
-                     Dim minuteur As New Timer With {.Interval = 100}
+                     Dim minuteur As New Windows.Forms.Timer With {.Interval = 100}
                      Dim essais As Integer = 0
                      AddHandler minuteur.Tick,
                          Sub()
