@@ -26,8 +26,7 @@ Friend Module Ui
                                     Application.SetUnhandledExceptionMode(UnhandledExceptionMode.CatchException)
                                     AddHandler Application.ThreadException, Sub(s, e) Erreurs.Add(e.Exception)
                                     hote = New Control()
-                                    hote.CreateControl()
-                                    Dim h = hote.Handle
+                                    hote.CreateControl() ' Invoke needs its handle.
                                     pret.Set()
                                     Application.Run()
                                 End Sub)

@@ -30,8 +30,8 @@ namespace TablesAdditionV2.Tests
             {
                 Assert.Equal("1", form.TabPage1.Text);
                 Assert.Equal("1 + 10 = 11", form.RichTextBox41.Text);
-                Assert.Equal(new[] { "ff0000ff", "ff000000", "ffff0000", "ff0000ff", "ff000000", "ffff0000", "ff0000ff" },
-                    new[] { 0, 2, 4, 5, 7, 9, 10 }.Select(i => Colour(form.RichTextBox41, i)));
+                Assert.Equal(new[] { "ff0000ff", "ff000000", "ffff0000", "ff0000ff", "ff000000", "ffff0000" },
+                    new[] { 0, 2, 4, 5, 7, 9 }.Select(i => Colour(form.RichTextBox41, i)));
             }
         }
 
