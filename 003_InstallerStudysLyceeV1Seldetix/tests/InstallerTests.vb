@@ -71,6 +71,7 @@ Public Class InstallerTests
     ''' Answers the modal windows as they open, from a timer on the UI thread: the folder choices
     ''' from Dossiers (Nothing cancels), the dialogs named in Non by their Cancel_Button, the others
     ''' by their OK button, message boxes by OK after noting their text; Actions replace the answer.
+    ''' Only the last modal window shown is answered, once each time it is shown.
     ''' </summary>
     Private Class Repondeur
         Implements IDisposable
@@ -88,27 +89,25 @@ Public Class InstallerTests
         End Function
 
         Private Sub Repondre(sender As Object, e As EventArgs) Handles minuterie.Tick
-            For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                If Not f.Visible Then repondus.Remove(f)
-                If Not f.Visible OrElse Not f.Modal OrElse repondus.Contains(f) Then Continue For
-                repondus.Add(f)
-                Dim nom As String = f.GetType().Name
-                Vus.Add(nom)
-                Dim fenetre As Form = f
-                If Actions.ContainsKey(nom) Then
-                    f.BeginInvoke(Sub() Actions(nom)(fenetre))
-                ElseIf nom = "DialogForm" Then
-                    Dim dossier As String = Dossiers.Dequeue()
-                    If dossier IsNot Nothing Then CType(Champ(f, "owner"), FolderBrowserDialog).SelectedPath = dossier
-                    f.DialogResult = If(dossier Is Nothing, DialogResult.Cancel, DialogResult.OK)
-                ElseIf nom = "MessageBoxForm" Then
-                    Messages.Add(CStr(Champ(f, "msgbox_text")))
-                    f.DialogResult = DialogResult.OK
-                Else
-                    Dim bouton As String = If(Non.Contains(nom), "Cancel_Button", If(nom = "AboutBoxStudys", "OKButton", "OK_Button"))
-                    CType(f.Controls.Find(bouton, True)(0), Button).PerformClick()
-                End If
-            Next
+            repondus.RemoveWhere(Function(x) Not x.Visible)
+            Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso x.Modal)
+            If f Is Nothing OrElse repondus.Contains(f) Then Return
+            repondus.Add(f)
+            Dim nom As String = f.GetType().Name
+            Vus.Add(nom)
+            If Actions.ContainsKey(nom) Then
+                f.BeginInvoke(Sub() Actions(nom)(f))
+            ElseIf nom = "DialogForm" Then
+                Dim dossier As String = Dossiers.Dequeue()
+                If dossier IsNot Nothing Then CType(Champ(f, "owner"), FolderBrowserDialog).SelectedPath = dossier
+                f.DialogResult = If(dossier Is Nothing, DialogResult.Cancel, DialogResult.OK)
+            ElseIf nom = "MessageBoxForm" Then
+                Messages.Add(CStr(Champ(f, "msgbox_text")))
+                f.DialogResult = DialogResult.OK
+            Else
+                Dim bouton As String = If(Non.Contains(nom), "Cancel_Button", If(nom = "AboutBoxStudys", "OKButton", "OK_Button"))
+                CType(f.Controls.Find(bouton, True)(0), Button).PerformClick()
+            End If
         End Sub
 
         Public Sub Dispose() Implements IDisposable.Dispose

@@ -37,18 +37,36 @@ Public Class InstallerStudysV3SeldetixTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Directory.Delete(accueil, True)
+        If Directory.Exists(DossierTemp()) Then Directory.Delete(DossierTemp(), True)
     End Sub
 
     ''' <summary>
-    ''' Shows the installer on a new STA thread (My.Forms default instances are per thread), ticks
-    ''' the named radio buttons, then runs the action while a timer answers each dialog that opens:
-    ''' folder choices take the next of <paramref name="dossiers"/> (Nothing cancels), the dialogs
-    ''' named in <paramref name="refus"/> get Cancel, every other one OK.
+    ''' One STA thread runs the forms of every test: Mono posts WebClient's events to the thread
+    ''' that first made a WinForms synchronization context, so a later thread would wait forever.
+    ''' </summary>
+    Private Shared ReadOnly travaux As New Concurrent.BlockingCollection(Of Action)
+
+    Shared Sub New()
+        Dim fil As New Thread(Sub()
+                                  For Each travail As Action In travaux.GetConsumingEnumerable()
+                                      travail()
+                                  Next
+                              End Sub) With {.IsBackground = True}
+        fil.SetApartmentState(ApartmentState.STA)
+        fil.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the installer on the UI thread, ticks the named radio buttons, then runs the action
+    ''' while a timer answers each dialog that opens: folder choices take the next of
+    ''' <paramref name="dossiers"/> (Nothing cancels), the dialogs named in <paramref name="refus"/>
+    ''' get Cancel, every other one OK.
     ''' </summary>
     Private Sub Executer(choix As String(), action As Action(Of Installeur), Optional dossiers As String() = Nothing, Optional refus As String() = Nothing)
         Dim reponses As New Queue(Of String)(If(dossiers, {}))
         Dim erreur As Exception = Nothing
-        Dim fil As New Thread(
+        Dim fini As New ManualResetEventSlim()
+        travaux.Add(
             Sub()
                 Dim f As New Installeur()
                 Dim traites As New HashSet(Of Form)
@@ -88,14 +106,11 @@ Public Class InstallerStudysV3SeldetixTests
                     erreur = ex
                 Finally
                     minuteur.Dispose()
-                    For Each d As Form In Application.OpenForms.Cast(Of Form).ToList()
-                        d.Dispose()
-                    Next
+                    f.Dispose()
+                    fini.Set()
                 End Try
             End Sub)
-        fil.SetApartmentState(ApartmentState.STA)
-        fil.Start()
-        fil.Join()
+        If Not fini.Wait(TimeSpan.FromMinutes(1)) Then Throw New TimeoutException("dialogues vus : " & String.Join(", ", vus))
         If erreur IsNot Nothing Then Throw New Exception(erreur.ToString(), erreur)
     End Sub
 

@@ -1,3 +1,4 @@
+Imports System.Text.RegularExpressions
 Imports System.Threading
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
@@ -96,19 +97,32 @@ Friend Module Ui
 
     ''' <summary>Closes the next message box.</summary>
     Friend Sub FermerMessage()
-        Repondre(Of Form)(Sub(f) f.Close(), "MessageBoxForm")
+        Repondre(Of Form)(Sub(f)
+                              Console.WriteLine("MSGBOX " & f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
+                              f.Close()
+                          End Sub, "MessageBoxForm")
     End Sub
 
     Private Function Descendants(ByVal parent As Control) As IEnumerable(Of Control)
         Return parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(Descendants(c)))
     End Function
 
-    ''' <summary>The colour of the character at this position in the editor.</summary>
+    ''' <summary>
+    ''' The colour of the character at this position in the editor, read from its RTF: Mono's
+    ''' SelectionColor answers with the previous run's colour at the edge of a run.
+    ''' </summary>
     Friend Function Couleur(ByVal position As Integer) As Color
-        With Formes.Editeur.RichTextBox1
-            .Select(position, 1)
-            Return .SelectionColor
-        End With
+        Dim rtf = Formes.Editeur.RichTextBox1.Rtf
+        Dim table = Regex.Matches(Regex.Match(rtf, "\\colortbl([^}]*)").Groups(1).Value, "\\red(\d+)\\green(\d+)\\blue(\d+)").Cast(Of Match)().Select(Function(c) Color.FromArgb(CInt(c.Groups(1).Value), CInt(c.Groups(2).Value), CInt(c.Groups(3).Value))).ToList()
+        Dim courante = Color.Black, n = 0
+        For Each t As Match In Regex.Matches(rtf.Substring(rtf.IndexOf("\pard")), "\\cf(\d+) ?|(\\'..|\\[\\{}]|\\(tab|par)\b ?|[^\\{}\r\n])|\\[a-z]+-?\d* ?|.", RegexOptions.Singleline)
+            If t.Groups(1).Success Then courante = table(CInt(t.Groups(1).Value))
+            If t.Groups(2).Success Then
+                If n = position Then Return courante
+                n += 1
+            End If
+        Next
+        Return Color.Empty
     End Function
 
     ''' <summary>Puts this text in the editor, in black.</summary>

@@ -61,7 +61,7 @@ namespace TablesTests
 
         // Runs the program through its own Main in a new application domain, where it is the entry assembly and
         // the speech voices are looked up afresh. Every 100 ms the watcher (a static Func<string>) is called on
-        // the program's thread; the first text it returns is handed back, and the program's forms are closed.
+        // the program's thread; the first text it returns is handed back, and then the program's forms are closed.
         public static string RunProgram(string exe, Type watcherType, string watcherMethod)
         {
             var domain = AppDomain.CreateDomain("program", null, AppDomain.CurrentDomain.SetupInformation);
@@ -79,15 +79,14 @@ namespace TablesTests
             var timer = new System.Windows.Forms.Timer { Interval = 100 };
             timer.Tick += (sender, e) =>
             {
-                if (domain.GetData("result") != null)
+                if (domain.GetData("result") == null)
+                    domain.SetData("result", watch());
+                if (domain.GetData("result") == null)
                     return;
-                var result = watch();
-                if (result == null)
-                    return;
-                domain.SetData("result", result);
-                timer.Stop();
-                foreach (var form in Application.OpenForms.Cast<Form>().Reverse().ToList())
-                    form.Close();
+                // One form a tick, the last opened first, so that a modal one ends before its owner closes.
+                var forms = Application.OpenForms.Cast<Form>().ToList();
+                if (forms.Count > 0)
+                    forms.Last().Close();
             };
             timer.Start();
             domain.ExecuteAssembly((string)domain.GetData("exe"));
@@ -105,7 +104,6 @@ namespace TablesTests
             if (box == null)
                 return null;
             var text = (string)box.GetType().GetField("msgbox_text", System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance).GetValue(box);
-            box.Close();
             return text;
         }
 
