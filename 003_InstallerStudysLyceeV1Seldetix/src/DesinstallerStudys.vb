@@ -15,7 +15,6 @@ Public Class DesinstallerStudys
     Private Sub Installer_Click(sender As Object, e As EventArgs) Handles Installer.Click
 
         ' Vérification folders
-        Dim UserName As String
         Dim pathVersion As String
         Dim CheminComplet As String
         Dim path As String

@@ -27,7 +27,6 @@ Public Class InstallerStudysLyceeV1Seldetix
 
         Dim nomProgramme, deleteDirectory, repertoireExtraction, repertoireVersionWord, adresseWord, modeleWordPlus As String
         Dim cheminRepertoire As String
-        Dim indexSlash As Integer
         Dim urlDeclaree As String
 
         Me.FolderBrowserDialog1 = New System.Windows.Forms.FolderBrowserDialog()

@@ -115,13 +115,35 @@ Public Class InstallerTests
         End Sub
     End Class
 
+    Private Shared ReadOnly porteur As Control = LancerFilUI()
+
     ''' <summary>
-    ''' Runs the body on a new STA thread, so the My.Forms default instances (one set per thread)
-    ''' start fresh; every window still open is disposed afterwards.
+    ''' One UI thread for all the tests, as the program has: Mono's WindowsFormsSynchronizationContext
+    ''' posts the download events to the first thread that made a control.
+    ''' </summary>
+    Private Shared Function LancerFilUI() As Control
+        Dim controle As Control = Nothing
+        Dim pret As New ManualResetEvent(False)
+        Dim fil As New Thread(
+            Sub()
+                controle = New Control()
+                controle.CreateControl()
+                pret.Set()
+                Application.Run()
+            End Sub) With {.IsBackground = True}
+        fil.SetApartmentState(ApartmentState.STA)
+        fil.Start()
+        pret.WaitOne()
+        Return controle
+    End Function
+
+    ''' <summary>
+    ''' Runs the body on the UI thread; every window still open is disposed afterwards, so the next
+    ''' test gets new My.Forms default instances.
     ''' </summary>
     Private Shared Sub SurFilUI(corps As Action(Of Repondeur))
         Dim erreur As Exception = Nothing
-        Dim fil As New Thread(
+        porteur.Invoke(
             Sub()
                 Dim capter As ThreadExceptionEventHandler = Sub(s, e) erreur = If(erreur, e.Exception)
                 AddHandler Application.ThreadException, capter
@@ -138,9 +160,6 @@ Public Class InstallerTests
                     RemoveHandler Application.ThreadException, capter
                 End Try
             End Sub)
-        fil.SetApartmentState(ApartmentState.STA)
-        fil.Start()
-        fil.Join()
         If erreur IsNot Nothing Then Throw New Exception(erreur.ToString(), erreur)
     End Sub
 

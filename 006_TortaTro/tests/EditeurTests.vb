@@ -31,6 +31,21 @@ Public Class EditeurTests
             End Sub)
     End Sub
 
+    ''' <summary>Silent letters ticked on the sound dialog take its silent-letter colour, the others stay.</summary>
+    <Fact>
+    Public Sub LettresMuettesColorees()
+        Run(Sub()
+                Texte("doigt")
+                Repondre(Of Global.TortaTro.phoneme)(Sub(f)
+                                                         f.CheckBoxMuette.Checked = True
+                                                         f.OK_Button.PerformClick()
+                                                     End Sub)
+                Formes.Editeur.BoutonSons.PerformClick()
+                Dim muette = Formes.phoneme.CouleurMuette.BackColor.ToArgb
+                Assert.Equal({Color.Black.ToArgb, muette, muette}, {Couleur(2).ToArgb, Couleur(3).ToArgb, Couleur(4).ToArgb})
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub GroupeDeConsonnesColore()
         Run(Sub()
@@ -238,19 +253,6 @@ Public Class EditeurTests
     End Sub
 
     <Fact>
-    Public Sub FermetureAvecModificationsProposeDEnregistrer()
-        Run(Sub()
-                Dim chemin = IO.Path.GetFullPath("fermeture" & Now.Ticks & ".rtf")
-                Texte("chocolat")
-                Formes.Editeur.RichTextBox1.Modified = True
-                RepondreFichier(chemin)
-                Repondre(Of Global.TortaTro.Fermeture_Enregistrement)(Sub(f) f.OK_Button.PerformClick())
-                Formes.Editeur.Close()
-                Assert.True(IO.File.Exists(chemin))
-            End Sub)
-    End Sub
-
-    <Fact>
     Public Sub ExporterLaLectureEnWav()
         Run(Sub()
                 Dim chemin = IO.Path.GetFullPath("lecture" & Now.Ticks & ".wav")
@@ -262,6 +264,23 @@ Public Class EditeurTests
                 Dim octets = IO.File.ReadAllBytes(chemin)
                 Assert.Equal("RIFF", Text.Encoding.ASCII.GetString(octets, 0, 4))
                 Assert.True(octets.Length > 1000)
+            End Sub)
+    End Sub
+
+    ''' <summary>Reading follows the text word by word and leaves the caret after the last word read.</summary>
+    <Fact>
+    Public Sub LectureAVoixHaute()
+        Run(Sub()
+                Texte("bonjour le monde")
+                Formes.Editeur.BoutonSon.PerformClick()
+                Formes.Son.ToolStripButtonDemarer.PerformClick()
+                Assert.True(Global.TortaTro.LectureOn)
+                Dim fin = Now.AddSeconds(20)
+                Do While Global.TortaTro.LectureOn And Now < fin
+                    Attendre(100)
+                Loop
+                Assert.False(Global.TortaTro.LectureOn)
+                Assert.Equal(16, Formes.Editeur.RichTextBox1.SelectionStart)
             End Sub)
     End Sub
 

@@ -97,10 +97,7 @@ Friend Module Ui
 
     ''' <summary>Closes the next message box.</summary>
     Friend Sub FermerMessage()
-        Repondre(Of Form)(Sub(f)
-                              Console.WriteLine("MSGBOX " & f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
-                              f.Close()
-                          End Sub, "MessageBoxForm")
+        Repondre(Of Form)(Sub(f) f.Close(), "MessageBoxForm")
     End Sub
 
     Private Function Descendants(ByVal parent As Control) As IEnumerable(Of Control)
