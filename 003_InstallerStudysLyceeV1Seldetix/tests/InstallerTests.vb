@@ -71,7 +71,8 @@ Public Class InstallerTests
     ''' Answers the modal windows as they open, from a timer on the UI thread: the folder choices
     ''' from Dossiers (Nothing cancels), the dialogs named in Non by their Cancel_Button, the others
     ''' by their OK button, message boxes by OK after noting their text; Actions replace the answer.
-    ''' Only the last modal window shown is answered, once each time it is shown.
+    ''' Only the last modal window shown is answered, once each time it is shown. Under Mono the
+    ''' folder browser's window is a DialogForm and a message box a MessageBoxForm.
     ''' </summary>
     Private Class Repondeur
         Implements IDisposable
