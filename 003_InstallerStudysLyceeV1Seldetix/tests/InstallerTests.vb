@@ -8,33 +8,6 @@ Imports Xunit
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' The stand-in download server (stubs/DownloadServer), started once for the tests on a free
-''' loopback port, with its archives built in a temporary folder.
-''' </summary>
-Public Class ServeurTelechargement
-    Implements IDisposable
-
-    Public ReadOnly Adresse As String
-    Public ReadOnly Dossier As String = Path.Combine(Path.GetTempPath(), "studys_serveur_" & Guid.NewGuid().ToString("N"))
-    Private ReadOnly processus As Process
-
-    Public Sub New()
-        Dim script As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs", "DownloadServer", "download_server.py"))
-        Dim info As New ProcessStartInfo("python3", """" & script & """ --port 0 --dir """ & Dossier & """") With {
-            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
-        processus = Process.Start(info)
-        Adresse = processus.StandardOutput.ReadLine()
-        processus.BeginErrorReadLine()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        processus.Kill()
-        processus.WaitForExit()
-        Directory.Delete(Dossier, True)
-    End Sub
-End Class
-
-''' <summary>
 ''' Each job of the installer and the uninstaller, run through the program's own buttons against
 ''' the stand-in server, with the user's folders under a temporary home.
 ''' </summary>

@@ -3,13 +3,13 @@ Imports System.IO
 
 ''' <summary>
 ''' The stand-in download server (stubs/DownloadServer) on a free loopback port, serving the
-''' archives and .msi files it builds in a temporary folder.
+''' archives and .msi files it builds in a temporary folder. 004's and 005's tests link this file.
 ''' </summary>
 Public Class ServeurTelechargement
     Implements IDisposable
 
     Public ReadOnly Adresse As String
-    Public ReadOnly Dossier As String = Path.Combine(Path.GetTempPath(), "studys5_" & Path.GetRandomFileName())
+    Public ReadOnly Dossier As String = Path.Combine(Path.GetTempPath(), "studys_serveur_" & Path.GetRandomFileName())
     Private ReadOnly processus As Process
 
     Public Sub New()
