@@ -106,6 +106,7 @@ Public Class Editeur
 
     Private Sub Editeur_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         If RichTextBox1.Modified Then Fermeture_Enregistrement.ShowDialog()
+        sauvegarderPreferences()
     End Sub
 
     Private Sub BoutonLettres_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BoutonLettres.Click

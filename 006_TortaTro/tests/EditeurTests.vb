@@ -136,6 +136,33 @@ Public Class EditeurTests
             End Sub)
     End Sub
 
+    ''' <summary>A word spacing kept as default and a voice chosen in Configurer are saved when the editor closes.</summary>
+    <Fact>
+    Public Sub EspacementEtVoixEnregistresALaFermeture()
+        Run(Sub()
+                Repondre(Of Global.TortaTro.EspacementMots)(Sub(f)
+                                                                f.RadioButton2.Checked = True
+                                                                f.OK_Button.PerformClick()
+                                                            End Sub)
+                Formes.Editeur.BoutonEspacementMots.PerformClick()
+                Formes.Editeur.BoutonSon.PerformClick()
+                Repondre(Of Global.TortaTro.ConfigurerVoix)(Sub(f)
+                                                                f.ChoixVoix.SelectedItem = "Anglais"
+                                                                f.OK_Button.PerformClick()
+                                                            End Sub)
+                Formes.Son.ToolStripButtonConfigurer.PerformClick()
+                Formes.Editeur.Close()
+                Dim anglais = "Microsoft Server Speech Text to Speech Voice (en-GB, Hazel)"
+                Dim lignes = IO.File.ReadAllLines("Preferences.txt")
+                Assert.Equal(anglais, lignes(10))
+                Assert.Equal("2", lignes(14))
+                Formes.Editeur.parametreParDefaut()
+                Formes.Editeur.Show()
+                Assert.Equal(anglais, Global.TortaTro.Voix)
+                Assert.Equal(2, Global.TortaTro.EspacementMot)
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub ParametresParDefautDepuisPreference()
         Run(Sub()
