@@ -1,4 +1,0 @@
-Partial Class phoneme
-    Inherits System.Windows.Forms.Form
-
-End Class
