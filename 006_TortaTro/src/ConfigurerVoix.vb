@@ -38,7 +38,6 @@ Public Class ConfigurerVoix
 
     Private Sub ConfigurerVoix_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
-        Dim voiceDescriLanguage As String
         Dim countryCode As String
         Dim indexParenthese As Integer
 

@@ -28,7 +28,7 @@ Public Class EspacementMots
         If VariablesGlobales.EchoOn = True Then VariablesGlobales.EchoOn = False
         If VariablesGlobales.EchocaracOn = True Then VariablesGlobales.EchocaracOn = False
 
-        Dim marqueur, pos, lgtext As Integer
+        Dim marqueur, lgtext As Integer
         Dim ech As String = "@mlb@"
         ' The index equals the number of spaces, so MT(k) is a run of k spaces.
         Dim MT(4) As String

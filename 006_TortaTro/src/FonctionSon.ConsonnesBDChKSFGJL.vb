@@ -10,7 +10,7 @@ Partial Module FonctionSon
     ''' </summary>
     Sub traitementB()
         For i = 0 To UBound(mots)
-            Dim voyelle, mot As String
+            Dim mot As String
             Dim v2 As Long
             mot = mots(i)
             'b
@@ -45,7 +45,7 @@ Partial Module FonctionSon
 #Region "D"
     Sub traitementD()
         For i = 0 To UBound(mots)
-            Dim voyelle, mot As String
+            Dim mot As String
             Dim v2 As Long
             mot = mots(i)
             'd
@@ -71,7 +71,7 @@ Partial Module FonctionSon
 #Region "Ch"
     Sub traitementCh()
         For i = 0 To UBound(mots)
-            Dim voyelle, mot As String
+            Dim mot As String
             Dim v2 As Long
             mot = mots(i)
             ' ch before l or r is left to traitementK, which colours it as k.
@@ -96,7 +96,7 @@ Partial Module FonctionSon
 #Region "K"
     Sub traitementK()
         For i = 0 To UBound(mots)
-            Dim s, voyelle, mot As String
+            Dim mot As String
             Dim v2 As Long
             mot = mots(i)
             ' These words are skipped entirely, so no c, k or q in them is coloured as k.
@@ -167,7 +167,7 @@ Partial Module FonctionSon
 #Region "S"
     Sub traitementS()
         For i = 0 To UBound(mots)
-            Dim s, s2, voyelle, mot As String
+            Dim s, s2, mot As String
             Dim v2 As Long
             mot = mots(i)
             ' A one-letter s or c word is coloured once, and every other S rule is skipped for it.
@@ -361,7 +361,7 @@ suivTi:
 #Region "F"
     Sub traitementF()
         For i = 0 To UBound(mots)
-            Dim voyelle, mot As String
+            Dim mot As String
             Dim v2 As Long
             mot = mots(i)
             m = Regex.Match(mot, "f", RegexOptions.IgnoreCase)
@@ -388,7 +388,7 @@ outsd:
     Sub traitementG()
         For i = 0 To UBound(mots)
             ' m2 here is a local String that hides the module-level Match of the same name.
-            Dim seconde, mot, m2 As String  ' a exetrioser (doigt)
+            Dim mot, m2 As String  ' a exetrioser (doigt)
             Dim v2 As Long
             mot = mots(i)
             ' Excludes n, so "gn" is not coloured as g, and needs a following letter, so a final g

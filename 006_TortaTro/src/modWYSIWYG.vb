@@ -19,7 +19,7 @@ Module modWYSIWYG
     ''' Returns that width in twips.
     ''' </summary>
     Public Function WYSIWYG_RTF(ByRef RTF As RichTextBox, ByRef pd As Drawing.Printing.PrintDocument)
-        Dim TWIPS As Integer, m_hDC As Integer, m_hDCAttrib As Integer, m_left As Integer
+        Dim TWIPS As Integer, m_hDCAttrib As Integer, m_left As Integer
         Dim devmode As IntPtr = pd.DefaultPageSettings.PrinterSettings.GetHdevnames
         Dim strdevmode As String = devmode.ToString
         With pd.DefaultPageSettings.PrinterSettings
