@@ -49,7 +49,6 @@ Public Class SetUpMotsOutil
     End Sub
 
     Private Sub ButtonSupprimerMot_Click(sender As System.Object, e As System.EventArgs) Handles ButtonSupprimerMot.Click
-        Dim mot_supprime As String = MotsOutil.SelectedItem
         MotsOutil.Items.Remove(MotsOutil.SelectedItem)
     End Sub
     Private Sub ButtonAjouterMot_Click(sender As System.Object, e As System.EventArgs) Handles ButtonAjouterMot.Click

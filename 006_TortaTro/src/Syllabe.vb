@@ -114,8 +114,6 @@ Module Syllabe
     Public Sub syllabiserTexte2()
         Dim couleurA As System.Drawing.Color = Syllabe1Defaut
         Dim couleurB As System.Drawing.Color = Syllabe2Defaut
-        Dim couleurRoute As System.Drawing.Color
-        couleurRoute = System.Drawing.Color.Black
         Dim etat As Integer = 0
         Dim i, ap, chuteP, nbSyl As Integer
         Dim tailleSyl, limite As Integer
