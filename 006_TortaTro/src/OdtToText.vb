@@ -8,8 +8,8 @@ Imports System.Xml
 
 Public Class OdtToText
   
-  Private docxFile As String = "" 'fichier docx
-  Private docxFileLocation As String = "content.xml" 'emplacement docxFile
+  Private odtFile As String = "" 'fichier odt
+  Private odtFileLocation As String = "content.xml" 'emplacement odtFile
 
 
 #Region "Méthodes privées"
@@ -22,9 +22,9 @@ Public Class OdtToText
         Dim doc = New XmlDocument()
         Dim sb = New StringBuilder()
         Try
-            Dim docxStream = New FileStream(docxFile, FileMode.Open)
-            Dim Archive As ZipArchive = New ZipArchive(docxStream, ZipArchiveMode.Read)
-            Dim docEntry As ZipArchiveEntry = Archive.GetEntry(docxFileLocation)
+            Dim odtStream = New FileStream(odtFile, FileMode.Open)
+            Dim Archive As ZipArchive = New ZipArchive(odtStream, ZipArchiveMode.Read)
+            Dim docEntry As ZipArchiveEntry = Archive.GetEntry(odtFileLocation)
             Dim docEntryStream = New StreamReader(docEntry.Open())
             doc.PreserveWhitespace = False
             doc.Load(docEntryStream)
@@ -33,7 +33,7 @@ Public Class OdtToText
             Dim bodyRoot As XmlNodeList = doc.DocumentElement.GetElementsByTagName("office:text")
             bodyRoot = bodyRoot(0).ChildNodes
             sb.Append(ReadNode(bodyRoot))
-            docxStream.Close()
+            odtStream.Close()
         Catch ex As Exception
             MsgBox("Problèmes lors de la lecture du fichier")
         End Try
@@ -80,11 +80,11 @@ Public Class OdtToText
 #Region "Init et Run"
 
   Public Sub New(ByVal fileName As String)
-    docxFile = fileName
+    odtFile = fileName
   End Sub
 
   Public Function ExtractText() As String
-    If String.IsNullOrEmpty(docxFile) Then Throw New Exception("Input file not specified.")
+    If String.IsNullOrEmpty(odtFile) Then Throw New Exception("Input file not specified.")
     Return ReadDocumentXml()
   End Function
 
