@@ -248,7 +248,7 @@ Partial Public Class phoneme
     ''' </summary>
     Public Sub enregistrerCouleur(Optional ByVal fichier As String = "")
         Dim formatter As New BinaryFormatter
-        Dim oReader As FileStream
+        Dim oWriter As FileStream
         Dim liste As New List(Of String)
 
         Dim enregistrer As New System.Windows.Forms.SaveFileDialog()
@@ -268,7 +268,7 @@ Partial Public Class phoneme
         Try
             ' FileMode.Create replaces an existing file of the same name, so saving over an older
             ' scheme overwrites it completely.
-            oReader = New FileStream(fichier, FileMode.Create)
+            oWriter = New FileStream(fichier, FileMode.Create)
             ' This order is the file format: afficherCouleur reads the entries back by position,
             ' so inserting, removing or reordering a line here moves every later colour to the
             ' wrong swatch. The list always holds 50 entries.
@@ -327,9 +327,9 @@ Partial Public Class phoneme
 
             ' The whole list is written in one Serialize call, and afficherCouleur expects exactly
             ' this List(Of String).
-            formatter.Serialize(oReader, liste)
+            formatter.Serialize(oWriter, liste)
 
-            oReader.Close()
+            oWriter.Close()
         Catch ex As Exception
             ' Any failure while creating or writing the file ends here and only shows this
             ' message. No colour on screen is changed by a failed save.
