@@ -3620,7 +3620,7 @@ namespace TablesAdditionV2
                             t.SelectionColor = Color.Black;
                         }
 
-                        string[] operations = t.Text.Split((char)pSep);
+                        string[] operations = t.Text.Split(pSep);
                         int plIndex = 0;
                         int sI;
                         var loopTo = Information.UBound(operations, 1);
