@@ -3644,9 +3644,7 @@ namespace TablesAdditionV2
 
         private void TablesAddition_Load(object sender, EventArgs e)
         {
-            double screenWidth;
             double screenHeight;
-            screenWidth = Screen.PrimaryScreen.WorkingArea.Width;
             screenHeight = Screen.PrimaryScreen.WorkingArea.Height;
             Left = 2;
             Top = checked((int)Math.Round(screenHeight - Height));

@@ -4138,7 +4138,6 @@ namespace TablesMultiplicationV3
         /// </summary>
         private void TablesAddition_Load(object sender, EventArgs e)
         {
-            double lrgRaw = Screen.PrimaryScreen.WorkingArea.Width;
             double hauteurRaw = Screen.PrimaryScreen.WorkingArea.Height;
             // A fixed 2-pixel gap from the left edge of the screen.
             Left = 2;
