@@ -3667,7 +3667,6 @@ namespace TablesAdditionV2
                 {
                     if (ctl is RichTextBox)
                     {
-                        t = (RichTextBox)ctl;
                         controls[i] = (Control)ctl;
                         i = checked(i - 1);
                     }
