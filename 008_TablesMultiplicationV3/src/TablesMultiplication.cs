@@ -15,7 +15,7 @@ namespace TablesMultiplicationV3
         {
             // Load is hooked before InitializeComponent, so the handler is in place before any
             // designer code runs.
-            Load += new EventHandler(TablesAddition_Load);
+            Load += new EventHandler(TablesMultiplication_Load);
             // The synthesizer is created before InitializeComponent. That way it already exists
             // once the button handlers are wired during the designer setup.
             speaker = new Microsoft.Speech.Synthesis.SpeechSynthesizer();
@@ -4136,7 +4136,7 @@ namespace TablesMultiplicationV3
         /// Places the form at the bottom-left corner of the primary screen's working area, which
         /// excludes the taskbar.
         /// </summary>
-        private void TablesAddition_Load(object sender, EventArgs e)
+        private void TablesMultiplication_Load(object sender, EventArgs e)
         {
             double hauteurRaw = Screen.PrimaryScreen.WorkingArea.Height;
             // A fixed 2-pixel gap from the left edge of the screen.
