@@ -4007,7 +4007,7 @@ namespace TablesMultiplicationV3
 
             SizeF stringLength;
             // e.Index is the tab being painted, which is not necessarily SelectedIndex.
-            string labelo = ctlTab.TabPages[e.Index].Text;
+            string label = ctlTab.TabPages[e.Index].Text;
 
             // index1 holds the index of the last tab painted, which is not the selected one.
             index1 = e.Index;
@@ -4015,7 +4015,7 @@ namespace TablesMultiplicationV3
 
             // The label is measured in the tab control's own font so the centring matches the font
             // it is drawn with.
-            stringLength = gfx.MeasureString(labelo, ctlTab.Font);
+            stringLength = gfx.MeasureString(label, ctlTab.Font);
 
             // The label sits 6 pixels inside the tab's left edge. It is not centred horizontally,
             // so wider labels such as "10" grow to the right.
@@ -4026,7 +4026,7 @@ namespace TablesMultiplicationV3
             y = (int)Math.Round(e.Bounds.Top + (e.Bounds.Height - stringLength.Height) / 2f);
 
             // The label is always black; the selected tab gets no separate look.
-            gfx.DrawString(labelo, ctlTab.Font, Brushes.Black, x, y);
+            gfx.DrawString(label, ctlTab.Font, Brushes.Black, x, y);
             foreach (Control c in ctlTab.TabPages[e.Index].Controls)
             {
                 // Only RichTextBox children are recoloured, so other controls added to a page are
@@ -4138,12 +4138,12 @@ namespace TablesMultiplicationV3
         /// </summary>
         private void TablesMultiplication_Load(object sender, EventArgs e)
         {
-            double hauteurRaw = Screen.PrimaryScreen.WorkingArea.Height;
+            double hauteurEcran = Screen.PrimaryScreen.WorkingArea.Height;
             // A fixed 2-pixel gap from the left edge of the screen.
             Left = 2;
             // Height is the whole window including its borders, so the bottom edge meets the end
             // of the working area. For a working area 1040 high and a window 558 high, Top is 482.
-            Top = (int)Math.Round(hauteurRaw - Height);
+            Top = (int)Math.Round(hauteurEcran - Height);
         }
 
         /// <summary>
