@@ -3678,7 +3678,7 @@ namespace TablesAdditionV2
                     speaker.SpeakAsync(t.Text);
                 }
             }
-            catch (Exception ex)
+            catch (Exception)
             {
                 Interaction.MsgBox("La voix d'Hortense n'est pas installée. Impossible de lire la table");
             }

@@ -4233,7 +4233,7 @@ namespace TablesMultiplicationV3
                         }
                 }
             }
-            catch (Exception ex)
+            catch (Exception)
             {
                 // Any exception from the try block ends here, not only a missing voice, and all of
                 // them get the same message.
