@@ -44,13 +44,13 @@ Public Class TroisiemePrendreS
         While (i <> 0)
             ' InStr is 1-based and returns 0 when no line feed is left. Each line ends with
             ' vbCrLf, so every line is found once.
-            i = InStr(CInt(i + 1), Conjugaison.Text, Chr(10))
+            i = InStr(i + 1, Conjugaison.Text, Chr(10))
             If i = 0 Then
                 Exit While
             End If
             ' With the line feed at 1-based position i, Select's 0-based start i - 7 takes the six
             ' characters just before it, which is the padded ending.
-            Conjugaison.Select(CInt(i - 7), 6)
+            Conjugaison.Select(i - 7, 6)
             Conjugaison.SelectionColor = Color.Red
         End While
     End Sub
@@ -85,12 +85,12 @@ Public Class TroisiemePrendreS
         Conjugaison.Text = Conjugaisonf
         i = 1
         While (i <> 0)
-            i = InStr(CInt(i + 1), Conjugaison.Text, Chr(10))
+            i = InStr(i + 1, Conjugaison.Text, Chr(10))
             If i = 0 Then
                 Exit While
             End If
             ' Same rule as in the present, with a width of 7.
-            Conjugaison.Select(CInt(i - 8), 7)
+            Conjugaison.Select(i - 8, 7)
             Conjugaison.SelectionColor = Color.Red
         End While
     End Sub
@@ -124,9 +124,9 @@ Public Class TroisiemePrendreS
             ' Each search starts one past the previous match, so the auxiliaries must stay in line
             ' order. For example, "eusses " is then found on the second line, not inside the
             ' first.
-            i = InStr(CInt(i + 1), Conjugaison.Text, pronom(k))
+            i = InStr(i + 1, Conjugaison.Text, pronom(k))
             j = pronom(k).Length
-            Conjugaison.Select(CInt(i - 1), j)
+            Conjugaison.Select(i - 1, j)
             Conjugaison.SelectionColor = Color.Blue
         Next k
     End Sub
@@ -156,9 +156,9 @@ Public Class TroisiemePrendreS
 
         i = 1
         For k = 0 To 5
-            i = InStr(CInt(i + 1), Conjugaison.Text, pronom(k))
+            i = InStr(i + 1, Conjugaison.Text, pronom(k))
             j = pronom(k).Length
-            Conjugaison.Select(CInt(i - 1), j)
+            Conjugaison.Select(i - 1, j)
             Conjugaison.SelectionColor = Color.Blue
         Next k
     End Sub
@@ -193,11 +193,11 @@ Public Class TroisiemePrendreS
         Conjugaison.Text = Conjugaisonf
         i = 1
         While (i <> 0)
-            i = InStr(CInt(i + 1), Conjugaison.Text, Chr(10))
+            i = InStr(i + 1, Conjugaison.Text, Chr(10))
             If i = 0 Then
                 Exit While
             End If
-            Conjugaison.Select(CInt(i - 10), 9)
+            Conjugaison.Select(i - 10, 9)
             Conjugaison.SelectionColor = Color.Red
         End While
     End Sub
@@ -228,9 +228,9 @@ Public Class TroisiemePrendreS
 
         i = 1
         For k = 0 To 5
-            i = InStr(CInt(i + 1), Conjugaison.Text, pronom(k))
+            i = InStr(i + 1, Conjugaison.Text, pronom(k))
             j = pronom(k).Length
-            Conjugaison.Select(CInt(i - 1), j)
+            Conjugaison.Select(i - 1, j)
             Conjugaison.SelectionColor = Color.Blue
         Next k
     End Sub
@@ -260,9 +260,9 @@ Public Class TroisiemePrendreS
 
         i = 1
         For k = 0 To 5
-            i = InStr(CInt(i + 1), Conjugaison.Text, pronom(k))
+            i = InStr(i + 1, Conjugaison.Text, pronom(k))
             j = pronom(k).Length
-            Conjugaison.Select(CInt(i - 1), j)
+            Conjugaison.Select(i - 1, j)
             Conjugaison.SelectionColor = Color.Blue
         Next k
     End Sub

@@ -798,9 +798,9 @@ Public Class TroisiemeSentirS
         If derniereL = "*" Then
             ' Drops the star so that the infinitive label and the radical are built from the bare
             ' verb.
-            infinitif.Text = CStr(i.Substring(0, Len(Verbes.SelectedItem) - 1))
+            infinitif.Text = i.Substring(0, Len(Verbes.SelectedItem) - 1)
         Else
-            infinitif.Text = CStr(i)
+            infinitif.Text = i
         End If
 
         ' The radical is the infinitive minus its last three letters, so every verb in the list
@@ -827,9 +827,9 @@ Public Class TroisiemeSentirS
         derniereL = i.Substring(Len(i) - 1, 1)
 
         If derniereL = "*" Then
-            infinitif.Text = CStr(i.Substring(0, Len(i) - 1))
+            infinitif.Text = i.Substring(0, Len(i) - 1)
         Else
-            infinitif.Text = CStr(i)
+            infinitif.Text = i
         End If
 
         radical.Text = infinitif.Text.Substring(0, Len(infinitif.Text) - 3)
