@@ -246,7 +246,7 @@ Public Class TroisiemeCraindreS
 
     End Sub
 
-    Private Sub TroisiemeCraindre_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub TroisiemeCraindreS_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' Runs each time the form gets focus, so the stem, participle and first letter are rebuilt
         ' from Aconjuguer.
         infinitif.Text = Aconjuguer

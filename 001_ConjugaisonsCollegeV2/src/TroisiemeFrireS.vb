@@ -266,7 +266,7 @@ Public Class TroisiemeFrireS
     ''' This runs on every activation, so infinitif always ends up showing Aconjuguer, whatever was
     ''' typed or picked before.
     ''' </summary>
-    Private Sub TroisiemeFrire_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub TroisiemeFrireS_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         infinitif.Text = Aconjuguer
         radical.Text = infinitif.Text.Substring(0, Len(infinitif.Text) - 3)
         participe.Text = radical.Text & "it"

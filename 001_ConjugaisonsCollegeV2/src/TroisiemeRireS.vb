@@ -180,7 +180,7 @@ Public Class TroisiemeRireS
         premiereL = infinitif.Text.Substring(0, 1)
     End Sub
 
-    Private Sub TroisiemeRire_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub TroisiemeRireS_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' Runs on every activation, so the labels always follow aconjuguer rather than the combo
         ' box.
         infinitif.Text = aconjuguer
