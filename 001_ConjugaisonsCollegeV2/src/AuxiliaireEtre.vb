@@ -6,7 +6,7 @@ Public Class AuxiliaireEtre
 
 #Region "Indicatif"
     Private Sub present_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles present.Click
-        Dim C, I As Integer
+        Dim C As Integer
         Dim P, S As String
         Dim Pr(5), Sg(5) As String
         ' Each form is padded to exactly six characters because the colouring below selects a
@@ -47,7 +47,7 @@ Public Class AuxiliaireEtre
     End Sub
     
     Private Sub imparfait_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles imparfait.Click
-        Dim C, I As Integer
+        Dim C As Integer
         Dim P, S As String
         Dim Pr(5), Sg(5) As String
 
@@ -89,7 +89,7 @@ Public Class AuxiliaireEtre
     End Sub
     
     Private Sub futur_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles futur.Click
-        Dim C, I As Integer
+        Dim C As Integer
         Dim P, S As String
         Dim Pr(5), Sg(5) As String
         Sg(0) = "serai "
@@ -123,7 +123,7 @@ Public Class AuxiliaireEtre
     End Sub
     
     Private Sub imperatif_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles imperatif.Click
-        Dim C, I As Integer
+        Dim C As Integer
         Dim P As String
         Dim Sg(2) As String
 
@@ -152,7 +152,7 @@ Public Class AuxiliaireEtre
     End Sub
     
     Private Sub PasseSimple_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasseSimple.Click
-        Dim C, I As Integer
+        Dim C As Integer
         Dim P, S As String
         Dim Pr(5), Sg(5) As String
         Sg(0) = "fus   "

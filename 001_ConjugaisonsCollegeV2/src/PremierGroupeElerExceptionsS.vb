@@ -19,7 +19,7 @@ Public Class PremierGroupeElerExceptionsS
         ' Conjugaison au présent
         ' *************************************************************************
 
-        Dim deb, fin As Integer
+        Dim deb As Integer
         Dim EntreLigne As String
         Dim pron2() As String = New String(5) {}
         Dim terminaisons() As String = New String(5) {}
@@ -72,7 +72,7 @@ Public Class PremierGroupeElerExceptionsS
         ' Conjugaison à l'imparfait 
         ' *************************************************************************
 
-        Dim deb, fin As Integer
+        Dim deb As Integer
         Dim EntreLigne As String
         Dim pron2() As String = New String(5) {}
         Dim terminaisons() As String = New String(5) {}
@@ -278,7 +278,7 @@ Public Class PremierGroupeElerExceptionsS
         ' Conjugaison au présent du conditionnel
         ' *************************************************************************
 
-        Dim deb, fin As Integer
+        Dim deb As Integer
         Dim EntreLigne As String
         Dim pron2() As String = New String(5) {}
         Dim terminaisons() As String = New String(5) {}

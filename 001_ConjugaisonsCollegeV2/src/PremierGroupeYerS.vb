@@ -8,7 +8,7 @@ Public Class PremierGroupeYerS
     ''' </summary>
     Dim premiereL As String
     Private Sub present_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles present.Click
-        Dim stemp, terminaison(5), Treduction(6), ch As String
+        Dim stemp, terminaison(5), Treduction(6) As String
         Dim i As Integer
 
         terminaison(0) = "ie  "
@@ -53,7 +53,7 @@ Public Class PremierGroupeYerS
     End Sub
 
     Private Sub Passe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Passe.Click
-        Dim ch, stemp, participechange(5), Treduction(5) As String
+        Dim stemp, participechange(5), Treduction(5) As String
         Dim k, j, i As Integer
         Dim pos As Integer = 1
 
@@ -92,7 +92,7 @@ Public Class PremierGroupeYerS
     End Sub
 
     Private Sub imparfait_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles imparfait.Click
-        Dim stemp, terminaison(5), Treduction(6), ch As String
+        Dim stemp, terminaison(5), Treduction(6) As String
         Dim i As Integer
 
         ' Padded to eight characters so the colouring loop can select a fixed width.
@@ -135,7 +135,7 @@ Public Class PremierGroupeYerS
     End Sub
 
     Private Sub PlusParfait_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlusParfait.Click
-        Dim ch, stemp, imparfaitchange(5), Treduction(5) As String
+        Dim stemp, imparfaitchange(5), Treduction(5) As String
         Dim k, j, i As Integer
         Dim pos As Integer = 1
 
@@ -170,7 +170,7 @@ Public Class PremierGroupeYerS
     End Sub
 
     Private Sub presentC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles presentC.Click
-        Dim stemp, terminaisonenvoF(5), terminaisonF(5), Treduction(6), ch, vbFutur As String
+        Dim stemp, terminaisonenvoF(5), terminaisonF(5), Treduction(6), vbFutur As String
         Dim i As Integer
 
         terminaisonenvoF(0) = "errais  "
@@ -229,7 +229,7 @@ Public Class PremierGroupeYerS
     End Sub
 
     Private Sub PasseC1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasseC1.Click
-        Dim ch, COND2participechange(5), stemp, COND1participechange(5), Treduction(5) As String
+        Dim COND2participechange(5), stemp, COND1participechange(5), Treduction(5) As String
         Dim k, j, i As Integer
         Dim pos As Integer = 1
 
@@ -265,7 +265,7 @@ Public Class PremierGroupeYerS
     End Sub
 
     Private Sub PasseC2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasseC2.Click
-        Dim ch, COND2participechange(5), stemp, COND1participechange(5), Treduction(5) As String
+        Dim COND2participechange(5), stemp, COND1participechange(5), Treduction(5) As String
         Dim k, j, i As Integer
         Dim pos As Integer = 1
 

@@ -13,7 +13,7 @@ Public Class TRoisiemeFaireS
     '******************************************
     Private Sub present_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles present.Click
         Dim sujoncVoyelle(6), conjug, Subjpres(5) As String
-        Dim i, pos As Integer
+        Dim i As Integer
 
         ' Each ending is padded with spaces to exactly 7 characters, because the colouring loop
         ' below paints the 7 characters just before each line break. Changing an ending's length
@@ -63,7 +63,7 @@ Public Class TRoisiemeFaireS
     '*******************************
     Private Sub imparfait_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles imparfait.Click
         Dim sujoncVoyelle(6), conjug, Subjimpar(5) As String
-        Dim i, pos As Integer
+        Dim i As Integer
 
         ' The third-person ending "ît" is padded to 7 characters like the others, so the red
         ' covers it plus its trailing spaces.
@@ -189,7 +189,7 @@ Public Class TRoisiemeFaireS
     '********************************************
     Private Sub presentC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles presentC.Click
         Dim sujoncVoyelle(6), conjug, Condpres(5) As String
-        Dim i, pos As Integer
+        Dim i As Integer
 
         ' "eraient" already fills the 7 characters, so it has no padding. For example, the radical
         ' "f" gives "feraient".

@@ -99,7 +99,7 @@ Public Class TroisiemeAcquerirS
 
         Dim temp As String
 
-        Dim i, j, k, l As Integer
+        Dim i As Integer
         Dim cjg(5) As String
 
         Dim jj(6) As String

@@ -5,8 +5,8 @@
 Public Class TroisiemeAllerS
 
     Private Sub present_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles present.Click
-        Dim i, j As Integer
-        Dim Conjug, Pronom, Texte As String
+        Dim i As Integer
+        Dim Conjug, Pronom As String
         Dim TabVerbes(5) As String
         Dim TabPronoms(5) As String
         ' Every form is padded to exactly 7 characters, because the colouring loop below selects
@@ -38,8 +38,8 @@ Public Class TroisiemeAllerS
 
 
     Private Sub imparfait_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles imparfait.Click
-        Dim i, j As Integer
-        Dim Conjug, Pronom, Texte As String
+        Dim i As Integer
+        Dim Conjug, Pronom As String
         Dim TabVerbes(5) As String
         Dim TabPronoms(5) As String
         TabVerbes(0) = "allasse   " : TabVerbes(1) = "allasses  " : TabVerbes(2) = "allât     " : TabVerbes(3) = "allassions" : TabVerbes(4) = "allassiez " : TabVerbes(5) = "allassent "
@@ -142,8 +142,8 @@ Public Class TroisiemeAllerS
     End Sub
 
     Private Sub presentC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles presentC.Click
-        Dim i, j As Integer
-        Dim Conjug, Pronom, Texte As String
+        Dim i As Integer
+        Dim Conjug, Pronom As String
         Dim TabVerbes(5) As String
         Dim TabPronoms(5) As String
         ' This uses the same 7-character padding as the present subjunctive, because the same

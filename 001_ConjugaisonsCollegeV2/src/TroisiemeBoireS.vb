@@ -10,7 +10,7 @@ Public Class TroisiemeBoireS
         Dim phrase1(5) As String
         Dim Txt As String
         Dim CptC As Integer
-        Dim P1, P2, cp As Integer
+        Dim P1 As Integer
         Dim pro1(5), pro2(6) As String
 
         ' Each ending is padded to 6 characters, because the red highlighting below selects a
@@ -51,7 +51,7 @@ Public Class TroisiemeBoireS
         Dim phrase1(5) As String
         Dim Txt As String
         Dim CptC As Integer
-        Dim P1, P2, cp As Integer
+        Dim P1 As Integer
         Dim pro1(5), pro2(6) As String
 
         pro1 = {"usse   ", "usses  ", "ût     ", "ussions", "ussiez ", "ussent "}
@@ -84,7 +84,7 @@ Public Class TroisiemeBoireS
         Dim pre3(5), pro2(5) As String
 
         Dim cp, CptC As Integer
-        Dim P1, P2 As Integer
+        Dim P1 As Integer
         Dim phrase2 As String
 
         pre3 = {"aie ", "aies ", "ait ", "ayons ", "ayez ", "aient "}
@@ -113,7 +113,7 @@ Public Class TroisiemeBoireS
         Dim pre3(5), pro2(5) As String
 
         Dim cp, CptC As Integer
-        Dim P1, P2 As Integer
+        Dim P1 As Integer
         Dim phrase2 As String
 
         pre3 = {"eusse ", "eusses ", "eût ", "eussions ", "eussiez ", "eussent "}
@@ -139,7 +139,7 @@ Public Class TroisiemeBoireS
         Dim phrase1(5) As String
         Dim Txt As String
         Dim CptC As Integer
-        Dim P1, P2, cp As Integer
+        Dim P1 As Integer
         Dim pro1(5), pro2(6) As String
 
         pro1 = {"oirais  ", "oirais  ", "oirait  ", "oirions ", "oiriez  ", "oiraient"}
@@ -170,7 +170,7 @@ Public Class TroisiemeBoireS
         Dim pre3(5), pro2(5) As String
 
         Dim cp, CptC As Integer
-        Dim P1, P2 As Integer
+        Dim P1 As Integer
         Dim phrase2 As String
 
         pre3 = {"aurais ", "aurais ", "aurait ", "aurions ", "auriez ", "auraient "}
@@ -198,7 +198,7 @@ Public Class TroisiemeBoireS
         Dim pre3(5), pro2(5) As String
 
         Dim cp, CptC As Integer
-        Dim P1, P2 As Integer
+        Dim P1 As Integer
         Dim phrase2 As String
 
         pre3 = {"eusse ", "eusses ", "eût ", "eussions ", "eussiez ", "eussent "}

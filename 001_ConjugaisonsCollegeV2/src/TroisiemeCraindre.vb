@@ -165,7 +165,6 @@ Public Class TroisiemeCraindre
         Dim i As Integer
         Dim j As Integer
         Dim L As Integer
-        Dim v As String
 
         ' pour "passe composé" Mise en place du verbe dans la zone "conjugaison"
         Ch = ""
@@ -198,7 +197,6 @@ Public Class TroisiemeCraindre
         Dim i As Integer
         Dim j As Integer
         Dim L As Integer
-        Dim v As String
 
         ' pour "plus que parfait" Mise en place du verbe dans la zone "conjugaison"
         Ch = ""
@@ -229,7 +227,6 @@ Public Class TroisiemeCraindre
         Dim i As Integer
         Dim j As Integer
         Dim L As Integer
-        Dim v As String
 
         ' pour "passe antérieur" Mise en place du verbe dans la zone "conjugaison"
         Ch = ""
@@ -259,7 +256,6 @@ Public Class TroisiemeCraindre
         Dim i As Integer
         Dim j As Integer
         Dim L As Integer
-        Dim v As String
 
         ' pour "futur antérieur" Mise en place du verbe dans la zone "conjugaison"
         Ch = ""

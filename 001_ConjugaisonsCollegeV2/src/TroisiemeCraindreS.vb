@@ -10,7 +10,7 @@ Public Class TroisiemeCraindreS
     Dim premiereL As String
     Private Sub present_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles present.Click
         Dim vterm2 As String
-        Dim i, n, j As Integer
+        Dim i, n As Integer
         Dim pronom2, terminaison2 As String
         Dim t() As String
         Dim p() As String
@@ -57,7 +57,7 @@ Public Class TroisiemeCraindreS
     End Sub
     Private Sub imparfait_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles imparfait.Click
         Dim vterm2 As String
-        Dim i, n, j As Integer
+        Dim i, n As Integer
         Dim pronom2, terminaison2 As String
         Dim t() As String
         Dim p() As String
@@ -148,7 +148,7 @@ Public Class TroisiemeCraindreS
 
     Private Sub presentC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles presentC.Click
         Dim vterm2 As String
-        Dim i, n, j As Integer
+        Dim i, n As Integer
         Dim pronom2, terminaison2 As String
         Dim t() As String
         Dim p() As String

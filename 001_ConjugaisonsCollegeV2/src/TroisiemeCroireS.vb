@@ -69,7 +69,7 @@ Public Class TroisiemeCroireS
 
     Private Sub Passe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Passe.Click
         Dim tableaffixes(5) As String
-        Dim l, j, o As Integer
+        Dim l, j As Integer
         Dim conj As String
         Dim tablepronoms(5) As String
 
@@ -96,7 +96,7 @@ Public Class TroisiemeCroireS
 
     Private Sub PlusParfait_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlusParfait.Click
         Dim tableaffixes(5) As String
-        Dim l, j, o As Integer
+        Dim l, j As Integer
         Dim conj As String
         Dim tablepronoms(5) As String
 
@@ -149,7 +149,7 @@ Public Class TroisiemeCroireS
 
     Private Sub PasseC1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasseC1.Click
         Dim tableaffixes(5) As String
-        Dim l, j, o As Integer
+        Dim l, j As Integer
         Dim conj As String
         Dim tablepronoms(5) As String
 
@@ -172,7 +172,7 @@ Public Class TroisiemeCroireS
 
     Private Sub PasseC2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasseC2.Click
         Dim tableaffixes(5) As String
-        Dim l, j, o As Integer
+        Dim l, j As Integer
         Dim conj As String
         Dim tablepronoms(5) As String
 

@@ -15,7 +15,6 @@ Public Class TroisiemeFrireS
                                              "que j' " & vbTab & vbTab}
         Dim li As String
         Dim i As Integer
-        Dim k As Integer
         Dim a As Integer
         ' This check matches the exact infinitive. For "frire", only the conditional buttons
         ' produce forms.
@@ -64,7 +63,6 @@ Public Class TroisiemeFrireS
                                              "que j' " & vbTab & vbTab}
         Dim li As String
         Dim i As Integer
-        Dim k As Integer
         Dim a As Integer
         If infinitif.Text = "frire" Then
             Conjugaison.Text = "Il n'y a pas d'imparfait du subjonctif pour ce verbe"
@@ -167,7 +165,6 @@ Public Class TroisiemeFrireS
                                              "j' " & vbTab & vbTab}
         Dim li As String
         Dim i As Integer
-        Dim k As Integer
         Dim a As Integer
         li = ""
         For i = 0 To 5

@@ -28,12 +28,11 @@ Public Class TroisiemeRompreS
         Next k
         Conjugaison.Text = T
 
-        Dim y, i As Integer
+        Dim y As Integer
         Dim j As Integer
         y = 1
         Do While y <> 0
             y = InStr(y + 1, Conjugaison.Text, vbLf)
-            i = 0
             j = 4
             If y <> 0 Then
                 ' In the box's text each line ends in a single Lf, and InStr is 1-based. So the Lf
@@ -66,12 +65,11 @@ Public Class TroisiemeRompreS
         Next k
         Conjugaison.Text = T
 
-        Dim y, i As Integer
+        Dim y As Integer
         Dim j As Integer
         y = 1
         Do While y <> 0
             y = InStr(y + 1, Conjugaison.Text, vbLf)
-            i = 0
             j = 7
             If y <> 0 Then
                 Conjugaison.Select(y - 8, j)
@@ -158,12 +156,11 @@ Public Class TroisiemeRompreS
         Next k
         Conjugaison.Text = T
 
-        Dim y, i As Integer
+        Dim y As Integer
         Dim j As Integer
         y = 1
         Do While y <> 0
             y = InStr(y + 1, Conjugaison.Text, vbLf)
-            i = 0
             j = 6
             If y <> 0 Then
                 Conjugaison.Select(y - 7, j)

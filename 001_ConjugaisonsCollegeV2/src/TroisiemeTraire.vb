@@ -8,7 +8,7 @@ Public Class TroisiemeTraire
 
     Private Sub present_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles present.Click
         'Nombre répétition, compteur pointeur , pointeur pour récupérer chaines
-        Dim Nbre, i, p As Integer
+        Dim i, p As Integer
         'Chaine vide Existante et tableau terminaison
         Dim terminaison() As String = {"is  ", "is  ", "it  ", "yons", "yez ", "ient"}
         'Chaine a remplir
@@ -39,7 +39,7 @@ Public Class TroisiemeTraire
 
     Private Sub imparfait_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles imparfait.Click
         'Nombre répétition, compteur pointeur , pointeur pour récupérer chaines
-        Dim Nbre, i, p As Integer
+        Dim i, p As Integer
         'Chaine vide Existante et tableau terminaison
         Dim terminaison() As String = {"yais  ", "yais  ", "yait  ", "yions ", "yiez  ", "yaient"}
         'Chaine a remplir
@@ -65,7 +65,7 @@ Public Class TroisiemeTraire
 
     Private Sub futur_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles futur.Click
         'Nombre répétition, compteur pointeur , pointeur pour récupérer chaines
-        Dim Nbre, i, p As Integer
+        Dim i, p As Integer
         'Chaine vide Existante et tableau terminaison
         Dim terminaison() As String = {"irai ", "iras ", "ira  ", "irons", "irez ", "iront"}
         'Chaine a remplir
@@ -91,7 +91,7 @@ Public Class TroisiemeTraire
 
     Private Sub imperatif_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles imperatif.Click
         'Nombre répétition, compteur pointeur , pointeur pour récupérer chaines
-        Dim Nbre, i, p As Integer
+        Dim i, p As Integer
         'Chaine vide Existante et tableau terminaison
         Dim terminaison() As String = {"is  ", "yons", "yez "}
         'Chaine a remplir
