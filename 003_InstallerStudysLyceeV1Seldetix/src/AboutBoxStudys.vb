@@ -2,15 +2,15 @@ Public NotInheritable Class AboutBoxStudys
 
     Private Sub AboutBox1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Initialiser la boîte de dialogue À propos de avec les informations de version de l'assembly.
-        Dim AuthorTitle As String
+        Dim ApplicationTitle As String
         ' An empty assembly title falls back to the assembly file name, so the caption always has
         ' a name after "À propos de".
         If My.Application.Info.Title <> "" Then
-            AuthorTitle = My.Application.Info.Title
+            ApplicationTitle = My.Application.Info.Title
         Else
-            AuthorTitle = System.IO.Path.GetFileNameWithoutExtension(My.Application.Info.AssemblyName)
+            ApplicationTitle = System.IO.Path.GetFileNameWithoutExtension(My.Application.Info.AssemblyName)
         End If
-        Me.Text = String.Format("À propos de {0}", AuthorTitle)
+        Me.Text = String.Format("À propos de {0}", ApplicationTitle)
         ' These values overwrite the designer's label texts on every load; change the assembly
         ' attributes, not the designer.
         Me.LabelProductName.Text = My.Application.Info.ProductName
