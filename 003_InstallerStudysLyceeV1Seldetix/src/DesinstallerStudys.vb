@@ -33,12 +33,6 @@ Public Class DesinstallerStudys
         ' Déclencher le résultat
         DialogMessage4.ShowDialog()
 
-        Dim directoryAffinitairePc As String
-        Dim directoryAffinitairePcNormal_DOTM As String
-
-        directoryAffinitairePc = path
-        directoryAffinitairePcNormal_DOTM = IO.Path.Combine(directoryAffinitairePc, "normal.dotm")
-
         Try
 
             ' normal0.dotm is taken as the saved original template. The current normal.dotm is
