@@ -49,8 +49,6 @@ Public Class InstallerStudysV3Seldetix
         End If
         My.Computer.FileSystem.CreateDirectory(dossier_tmp)
 
-        Dim username As String
-        username = Environment.UserName
         dossier2_install_defaut = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Microsoft", "Templates") ' pour mettre studysPlus par défaut
         dossier_install_defaut = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Microsoft", "Word", "STARTUP")
 
