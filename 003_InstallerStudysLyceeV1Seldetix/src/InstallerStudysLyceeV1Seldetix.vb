@@ -30,8 +30,7 @@ Public Class InstallerStudysLyceeV1Seldetix
         Dim urlDeclaree As String
 
         Me.FolderBrowserDialog1 = New System.Windows.Forms.FolderBrowserDialog()
-        Dim executable As String = Application.StartupPath
-        nomProgramme = executable
+        nomProgramme = Application.StartupPath
 
         '                                   NOM DU PROGRAMME
         '--------------------------------------------------------------------------------------------

@@ -34,13 +34,12 @@ Public Class InstallerStudysV3Seldetix
         nomModelefrStu = "MSSpeech_TTS_fr-FR_Hortense.msi"
 
         FolderBrowserDialog1 = New FolderBrowserDialog
-        Dim modele, Fichier As String
+        Dim Fichier As String
 
 
         Dim cheminExe As String
         cheminExe = Application.StartupPath
-        modele = cheminExe
-        dossier_tmp = IO.Path.Combine(modele, "Temp")
+        dossier_tmp = IO.Path.Combine(cheminExe, "Temp")
         dossier_zip = ""
 
         If My.Computer.FileSystem.DirectoryExists(dossier_tmp) Then
