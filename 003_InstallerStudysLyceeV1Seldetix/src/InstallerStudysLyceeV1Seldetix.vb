@@ -27,7 +27,7 @@ Public Class InstallerStudysLyceeV1Seldetix
 
         Dim nomProgramme, deleteDirectory, repertoireExtraction, repertoireVersionWord, adresseWord, modeleWordPlus As String
         Dim cheminRepertoire As String
-        Dim urlDeclaree As String
+        Dim fichierModele As String
 
         Me.FolderBrowserDialog1 = New System.Windows.Forms.FolderBrowserDialog()
         nomProgramme = Application.StartupPath
@@ -51,21 +51,21 @@ Public Class InstallerStudysLyceeV1Seldetix
         repertoireVersionWord = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Microsoft", "Templates")
 
         adresseWord = ""
-        urlDeclaree = ""
+        fichierModele = ""
 
         If Me.Word2007.Checked = True Then
             adresseWord = nomTemplate
-            urlDeclaree = templateExtension
+            fichierModele = templateExtension
         End If
 
 
         If Me.Word2010.Checked = True Then
             If Me.SVNon.Checked = True Then
                 adresseWord = nomZip
-                urlDeclaree = templateExtensionWord2010
+                fichierModele = templateExtensionWord2010
             Else
                 adresseWord = nomZipSV
-                urlDeclaree = templateExtensionSV
+                fichierModele = templateExtensionSV
 
             End If
         End If
@@ -74,10 +74,10 @@ Public Class InstallerStudysLyceeV1Seldetix
         If Me.Word2013.Checked = True Then
             If Me.SVNon.Checked = True Then
                 adresseWord = nomZipWord2016
-                urlDeclaree = templateExtensionWord2016
+                fichierModele = templateExtensionWord2016
             Else
                 adresseWord = nomZipWord2016SV
-                urlDeclaree = templateExtension2016SV
+                fichierModele = templateExtension2016SV
             End If
         End If
 
@@ -182,8 +182,8 @@ Public Class InstallerStudysLyceeV1Seldetix
 
 
                 Try
-                    Dim repertoireNormal As String = IO.Path.Combine(repertoireTemplate, urlDeclaree)
-                    Dim templateSource As String = IO.Path.Combine(repertoireExtraction, adresseWord, urlDeclaree)
+                    Dim repertoireNormal As String = IO.Path.Combine(repertoireTemplate, fichierModele)
+                    Dim templateSource As String = IO.Path.Combine(repertoireExtraction, adresseWord, fichierModele)
                     My.Computer.FileSystem.CopyFile(templateSource, repertoireNormal, True)
 
                 Catch ex As Exception
@@ -195,8 +195,8 @@ Public Class InstallerStudysLyceeV1Seldetix
             Else
 
                 Try
-                    Dim repertoireNormal As String = IO.Path.Combine(repertoireTemplate, urlDeclaree)
-                    Dim templateSource As String = IO.Path.Combine(repertoireExtraction, adresseWord, urlDeclaree)
+                    Dim repertoireNormal As String = IO.Path.Combine(repertoireTemplate, fichierModele)
+                    Dim templateSource As String = IO.Path.Combine(repertoireExtraction, adresseWord, fichierModele)
                     My.Computer.FileSystem.CopyFile(templateSource, repertoireNormal, True)
 
                     Dim appLink As String
@@ -205,9 +205,9 @@ Public Class InstallerStudysLyceeV1Seldetix
                     Dim nomRaccourci As String
 
                     appLink = System.Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)
-                    nomRaccourci = IO.Path.GetFileNameWithoutExtension(urlDeclaree)
+                    nomRaccourci = IO.Path.GetFileNameWithoutExtension(fichierModele)
                     shortcut = CType(wsh.CreateShortcut(IO.Path.Combine(appLink, nomRaccourci & ".lnk")), IWshRuntimeLibrary.IWshShortcut)
-                    shortcut.TargetPath = IO.Path.Combine(repertoireTemplate, urlDeclaree)
+                    shortcut.TargetPath = IO.Path.Combine(repertoireTemplate, fichierModele)
                     shortcut.Save()
 
                 Catch ex As Exception
