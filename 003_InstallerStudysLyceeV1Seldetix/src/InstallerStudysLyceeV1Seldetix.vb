@@ -182,9 +182,9 @@ Public Class InstallerStudysLyceeV1Seldetix
 
 
                 Try
-                    Dim repertoireNormal As String = IO.Path.Combine(repertoireTemplate, fichierModele)
+                    Dim templateDestination As String = IO.Path.Combine(repertoireTemplate, fichierModele)
                     Dim templateSource As String = IO.Path.Combine(repertoireExtraction, adresseWord, fichierModele)
-                    My.Computer.FileSystem.CopyFile(templateSource, repertoireNormal, True)
+                    My.Computer.FileSystem.CopyFile(templateSource, templateDestination, True)
 
                 Catch ex As Exception
                     MessageBox.Show("Erreur lors de l'installation du modèle : " & vbCrLf & ex.Message, "Erreur", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -195,9 +195,9 @@ Public Class InstallerStudysLyceeV1Seldetix
             Else
 
                 Try
-                    Dim repertoireNormal As String = IO.Path.Combine(repertoireTemplate, fichierModele)
+                    Dim templateDestination As String = IO.Path.Combine(repertoireTemplate, fichierModele)
                     Dim templateSource As String = IO.Path.Combine(repertoireExtraction, adresseWord, fichierModele)
-                    My.Computer.FileSystem.CopyFile(templateSource, repertoireNormal, True)
+                    My.Computer.FileSystem.CopyFile(templateSource, templateDestination, True)
 
                     Dim appLink As String
                     Dim wsh As New IWshRuntimeLibrary.IWshShell_Class
