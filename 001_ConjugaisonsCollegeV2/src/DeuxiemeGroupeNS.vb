@@ -341,18 +341,18 @@ Public Class DeuxiemeGroupeNS
 
         If (derniereL <> "*") Then 'verbe non pronominal
             For i = 0 To 5
-                conjugaisonEcrire = conjugaisonEcrire + independantSubjonctif(i) + Chr(9) + terminaisonAuxiliaire(i) + " " + participe.Text + Chr(13) + Chr(10)
+                conjugaisonEcrire = conjugaisonEcrire + independantSubjonctif(i) + Chr(9) + terminaisonAuxiliaire(i) + participe.Text + Chr(13) + Chr(10)
             Next
 
         Else
             For i = 0 To 2
-                conjugaisonEcrire = conjugaisonEcrire + sujPro(i) + Chr(9) + terminaisonVerbe(i) + " " + participe.Text + Chr(13) + Chr(10)
+                conjugaisonEcrire = conjugaisonEcrire + sujPro(i) + Chr(9) + terminaisonVerbe(i) + participe.Text + Chr(13) + Chr(10)
             Next
-            conjugaisonEcrire = conjugaisonEcrire + sujPro(3) + Chr(9) + terminaisonVerbe(3) + " " + participe.Text & "e" + Chr(13) + Chr(10)
+            conjugaisonEcrire = conjugaisonEcrire + sujPro(3) + Chr(9) + terminaisonVerbe(3) + participe.Text & "e" + Chr(13) + Chr(10)
             For i = 4 To 6
-                conjugaisonEcrire = conjugaisonEcrire + sujPro(i) + Chr(9) + terminaisonVerbe(i) + " " + participe.Text & "s" + Chr(13) + Chr(10)
+                conjugaisonEcrire = conjugaisonEcrire + sujPro(i) + Chr(9) + terminaisonVerbe(i) + participe.Text & "s" + Chr(13) + Chr(10)
             Next
-            conjugaisonEcrire = conjugaisonEcrire + sujPro(7) + Chr(9) + terminaisonVerbe(7) + " " + participe.Text & "es" + Chr(13) + Chr(10)
+            conjugaisonEcrire = conjugaisonEcrire + sujPro(7) + Chr(9) + terminaisonVerbe(7) + participe.Text & "es" + Chr(13) + Chr(10)
         End If
 
         Conjugaison.Text = conjugaisonEcrire

@@ -92,7 +92,7 @@ Public Class PremierGroupeNS
         Dim acc1, i, longu As Integer
         Dim ecrit As String
         '1er groupe: cas général
-        term1 = New String() {"sois" & Space(1), "sois" & Space(1), "soit" & Space(1), "soit" & Space(1), "soyons" & Space(1), "soyez" & Space(1), "soient" & Space(1), "soient"}
+        term1 = New String() {"sois" & Space(1), "sois" & Space(1), "soit" & Space(1), "soit" & Space(1), "soyons" & Space(1), "soyez" & Space(1), "soient" & Space(1), "soient" & Space(1)}
         ' pers1 and term1 have eight entries because être verbs split il/on from elle and ils from
         ' elles for participle agreement.
         pers1 = New String() {"que je " & Chr(9) & Chr(9), "que tu " & Chr(9) & Chr(9), "qu'il, on " & Chr(9) & Chr(9), "qu'elle " & Chr(9) & Chr(9), "que nous " & Chr(9), "que vous " & Chr(9), "qu'ils " & Chr(9) & Chr(9), "qu'elles " & Chr(9) & Chr(9)}
@@ -105,18 +105,18 @@ Public Class PremierGroupeNS
         If derniereL <> "*" Then
             'verbe du premier groupe cas général
             For i = 0 To 5
-                ecrit = ecrit & pers2(i) & Chr(9) & term2(i) & Space(1) & participe.Text & Chr(13) & Chr(10)
+                ecrit = ecrit & pers2(i) & Chr(9) & term2(i) & participe.Text & Chr(13) & Chr(10)
             Next
         Else
             For i = 0 To 2
-                ecrit = ecrit & pers1(i) & Chr(9) & term1(i) & Space(1) & participe.Text & Chr(13) & Chr(10)
+                ecrit = ecrit & pers1(i) & Chr(9) & term1(i) & participe.Text & Chr(13) & Chr(10)
             Next
             ' Agreement: elle adds "e", nous, vous and ils add "s", elles adds "es".
-            ecrit = ecrit & pers1(3) & Chr(9) & term1(3) & Space(1) & participe.Text & "e" & Chr(13) & Chr(10)
+            ecrit = ecrit & pers1(3) & Chr(9) & term1(3) & participe.Text & "e" & Chr(13) & Chr(10)
             For i = 4 To 6
-                ecrit = ecrit & pers1(i) & Chr(9) & term1(i) & Space(1) & participe.Text & "s" & Chr(13) & Chr(10)
+                ecrit = ecrit & pers1(i) & Chr(9) & term1(i) & participe.Text & "s" & Chr(13) & Chr(10)
             Next
-            ecrit = ecrit & pers1(7) & Chr(9) & term1(7) & Space(1) & participe.Text & "es" & Chr(13) & Chr(10)
+            ecrit = ecrit & pers1(7) & Chr(9) & term1(7) & participe.Text & "es" & Chr(13) & Chr(10)
         End If
         Conjugaison.Text = ecrit
         i = 1
@@ -155,17 +155,17 @@ Public Class PremierGroupeNS
         If derniereL <> "*" Then
             '1er groupe cas général
             For acc1 = 0 To 5
-                ecrit = ecrit & pers2(acc1) & Chr(9) & term2(acc1) & Space(1) & participe.Text & Chr(13) & Chr(10)
+                ecrit = ecrit & pers2(acc1) & Chr(9) & term2(acc1) & participe.Text & Chr(13) & Chr(10)
             Next
         Else
             For acc1 = 0 To 2
-                ecrit = ecrit & pers1(acc1) & Chr(9) & term1(acc1) & Space(1) & participe.Text & Chr(13) & Chr(10)
+                ecrit = ecrit & pers1(acc1) & Chr(9) & term1(acc1) & participe.Text & Chr(13) & Chr(10)
             Next
-            ecrit = ecrit & pers1(3) & Chr(9) & term1(3) & Space(1) & participe.Text & "e" & Chr(13) & Chr(10)
+            ecrit = ecrit & pers1(3) & Chr(9) & term1(3) & participe.Text & "e" & Chr(13) & Chr(10)
             For acc1 = 4 To 6
-                ecrit = ecrit & pers1(acc1) & Chr(9) & term1(acc1) & Space(1) & participe.Text & "s" & Chr(13) & Chr(10)
+                ecrit = ecrit & pers1(acc1) & Chr(9) & term1(acc1) & participe.Text & "s" & Chr(13) & Chr(10)
             Next
-            ecrit = ecrit & pers1(7) & Chr(9) & term1(7) & Space(1) & participe.Text & "es" & Chr(13) & Chr(10)
+            ecrit = ecrit & pers1(7) & Chr(9) & term1(7) & participe.Text & "es" & Chr(13) & Chr(10)
         End If
         Conjugaison.Text = ecrit
         i = 1
@@ -298,17 +298,17 @@ Public Class PremierGroupeNS
         If derniereL <> "*" Then
             'verbe du premier groupe cas général
             For acc1 = 0 To 5
-                ecrit = ecrit & pers2(acc1) & Chr(9) & term2(acc1) & Space(1) & participe.Text & Chr(13) & Chr(10)
+                ecrit = ecrit & pers2(acc1) & Chr(9) & term2(acc1) & participe.Text & Chr(13) & Chr(10)
             Next
         Else
             For acc1 = 0 To 2
-                ecrit = ecrit & pers1(acc1) & Chr(9) & term1(acc1) & Space(1) & participe.Text & Chr(13) & Chr(10)
+                ecrit = ecrit & pers1(acc1) & Chr(9) & term1(acc1) & participe.Text & Chr(13) & Chr(10)
             Next
-            ecrit = ecrit & pers1(3) & Chr(9) & term1(3) & Space(1) & participe.Text & "e" & Chr(13) & Chr(10)
+            ecrit = ecrit & pers1(3) & Chr(9) & term1(3) & participe.Text & "e" & Chr(13) & Chr(10)
             For acc1 = 4 To 6
-                ecrit = ecrit & pers1(acc1) & Chr(9) & term1(acc1) & Space(1) & participe.Text & "s" & Chr(13) & Chr(10)
+                ecrit = ecrit & pers1(acc1) & Chr(9) & term1(acc1) & participe.Text & "s" & Chr(13) & Chr(10)
             Next
-            ecrit = ecrit & pers1(7) & Chr(9) & term1(7) & Space(1) & participe.Text & "es" & Chr(13) & Chr(10)
+            ecrit = ecrit & pers1(7) & Chr(9) & term1(7) & participe.Text & "es" & Chr(13) & Chr(10)
         End If
         Conjugaison.Text = ecrit
         i = 1
@@ -347,13 +347,13 @@ Public Class PremierGroupeNS
             Next
         Else
             For acc1 = 0 To 2
-                ecrit = ecrit & pers1(acc1) & Chr(9) & term1(acc1) & Space(1) & participe.Text & Chr(13) & Chr(10)
+                ecrit = ecrit & pers1(acc1) & Chr(9) & term1(acc1) & participe.Text & Chr(13) & Chr(10)
             Next
-            ecrit = ecrit & pers1(3) & Chr(9) & term1(3) & Space(1) & participe.Text & "e" & Chr(13) & Chr(10)
+            ecrit = ecrit & pers1(3) & Chr(9) & term1(3) & participe.Text & "e" & Chr(13) & Chr(10)
             For acc1 = 4 To 6
-                ecrit = ecrit & pers1(acc1) & Chr(9) & term1(acc1) & Space(1) & participe.Text & "s" & Chr(13) & Chr(10)
+                ecrit = ecrit & pers1(acc1) & Chr(9) & term1(acc1) & participe.Text & "s" & Chr(13) & Chr(10)
             Next
-            ecrit = ecrit & pers1(7) & Chr(9) & term1(7) & Space(1) & participe.Text & "es" & Chr(13) & Chr(10)
+            ecrit = ecrit & pers1(7) & Chr(9) & term1(7) & participe.Text & "es" & Chr(13) & Chr(10)
         End If
         Conjugaison.Text = ecrit
         i = 1
