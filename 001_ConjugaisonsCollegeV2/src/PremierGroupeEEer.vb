@@ -197,7 +197,7 @@ Public Class PremierGroupeEEer
         ' Each search starts just after the previous match, so repeated auxiliaries such as "est "
         ' land on successive rows. The array order must follow the row order, and each auxiliary
         ' must occur after the one before it.
-        For i = 0 To 5
+        For i = 0 To If(derniereL = "*", 7, 5)
             If derniereL <> "*" Then
                 pos = InStr(pos + 1, Conjugaison.Text, terminaisonsNonReflechi(i))
                 lg = terminaisonsNonReflechi(i).Length
@@ -239,7 +239,7 @@ Public Class PremierGroupeEEer
 
         Dim pos As Integer = 1
         Dim lg As Integer
-        For i = 0 To 5
+        For i = 0 To If(derniereL = "*", 7, 5)
             If derniereL <> "*" Then
                 pos = InStr(pos + 1, Conjugaison.Text, terminaisonsNonReflechi(i))
                 lg = terminaisonsNonReflechi(i).Length
@@ -279,7 +279,7 @@ Public Class PremierGroupeEEer
 
         Dim pos As Integer = 1
         Dim lg As Integer
-        For i = 0 To 5
+        For i = 0 To If(derniereL = "*", 7, 5)
             If derniereL <> "*" Then
                 pos = InStr(pos + 1, Conjugaison.Text, terminaisonsNonReflechi(i))
                 lg = terminaisonsNonReflechi(i).Length
@@ -319,7 +319,7 @@ Public Class PremierGroupeEEer
 
         Dim pos As Integer = 1
         Dim lg As Integer
-        For i = 0 To 5
+        For i = 0 To If(derniereL = "*", 7, 5)
             If derniereL <> "*" Then
                 pos = InStr(pos + 1, Conjugaison.Text, terminaisonsNonReflechi(i))
                 lg = terminaisonsNonReflechi(i).Length
@@ -384,8 +384,8 @@ Public Class PremierGroupeEEer
     End Sub
 
     Private Sub Verbes_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Verbes.SelectedIndexChanged
-        ' Only infinitif, radical, participe, premiereL and radi1 are refreshed here. derniereL,
-        ' peser and radi2 keep their values until the next Activated rereads AconjuguerG1.
+        ' infinitif, radical, participe, premiereL and radi1 are refreshed here. derniereL,
+        ' peser and radi2 are refreshed by the Activated rebuild called at the end.
         infinitif.Text = Verbes.SelectedItem.ToString().Trim(" "c)
         ' Written back so that reactivating the form, for example after the subjunctive screen,
         ' rebuilds this verb rather than the previous one.
@@ -401,6 +401,7 @@ Public Class PremierGroupeEEer
         Else
             radi1 = radical.Text
         End If
+        PremierGroupeEEer_Activated(sender, e)
     End Sub
     Private Sub BtnSubjonctif_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSubjonctif.Click
         PremierGroupeEEerS.Show()
