@@ -40,7 +40,7 @@ Public Class PremierGroupeEEerS
         Do While (cpt <> 0)
             cpt = InStr(cpt + 1, Conjugaison.Text, vbLf)
             If cpt = 0 Then Exit Do
-            Conjugaison.Select(cpt - 4, 3)
+            Conjugaison.Select(cpt - 5, 4)
             Conjugaison.SelectionColor = Color.Red
         Loop
     End Sub
@@ -75,7 +75,7 @@ Public Class PremierGroupeEEerS
         Dim Tser(), Personnes(), Tav(), S() As String
         Dim cpt, bal, pos, lon As Integer
         Dim [to] As String
-        Tser = {"sois ", "sois ", "soit ", "soit ", "soyons ", "soyez ", "soient ", "soient"}
+        Tser = {"sois ", "sois ", "soit ", "soit ", "soyons ", "soyez ", "soient ", "soient "}
         Personnes = {"que je " & vbTab & vbTab, "que tu " & vbTab & vbTab, "qu'il, on " & vbTab & vbTab, "qu'elle " & vbTab & vbTab, "que nous " & vbTab, "que vous " & vbTab, "qu'ils " & vbTab & vbTab, "qu'elles " & vbTab}
         Tav = {"aie ", "aies ", "ait ", "ayons ", "ayez ", "aient "}
         ' The auxiliary starts with a vowel, so the first person is always "que j'" whatever the
@@ -105,7 +105,7 @@ Public Class PremierGroupeEEerS
         ' Each search starts just after the previous hit, so repeated forms such as "sois " land
         ' on successive rows in table order. The trailing space keeps "aie " from matching inside
         ' "aies " or "aient ". If a form is not found, pos is 0 and Select gets -1, which throws.
-        For bal = 0 To 5
+        For bal = 0 To If(derniereL <> "*", 5, 7)
             If (derniereL <> "*") Then
                 pos = InStr(pos + 1, Conjugaison.Text, Tav(bal))
                 lon = Tav(bal).Length
@@ -145,7 +145,7 @@ Public Class PremierGroupeEEerS
 
         Conjugaison.Text = [to]
         pos = 1
-        For bal = 0 To 5
+        For bal = 0 To If(derniereL <> "*", 5, 7)
             If (derniereL <> "*") Then
                 pos = InStr(pos + 1, Conjugaison.Text, Tav(bal))
                 lon = Tav(bal).Length
@@ -209,8 +209,8 @@ Public Class PremierGroupeEEerS
     End Sub
 
     ''' <summary>
-    ''' Only radi1 is recomputed here. peser, radi2 and derniereL keep the values set at the last
-    ''' activation.
+    ''' Only radi1 and derniereL are recomputed here. peser and radi2 keep the values set at the
+    ''' last activation.
     ''' </summary>
     Private Sub Verbes_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Verbes.SelectedIndexChanged
         Dim posG As Integer
@@ -219,6 +219,7 @@ Public Class PremierGroupeEEerS
         ' Writing the plain infinitive back means the next Activated rebuilds this verb, with no
         ' "*" and so with avoir.
         AconjuguerG1 = infinitif.Text
+        derniereL = infinitif.Text.Substring(Len(infinitif.Text) - 1, 1)
         radical.Text = infinitif.Text.Substring(0, Len(infinitif.Text) - 2)
         participe.Text = radical.Text + "é"
         premiereL = infinitif.Text.Substring(0, 1)
@@ -256,7 +257,7 @@ Public Class PremierGroupeEEerS
         Do While (cpt <> 0)
             cpt = InStr(cpt + 1, Conjugaison.Text, vbLf)
             If cpt = 0 Then Exit Do
-            Conjugaison.Select(cpt - 7, 6)
+            Conjugaison.Select(cpt - 8, 7)
             Conjugaison.SelectionColor = Color.Red
         Loop
     End Sub
@@ -287,7 +288,7 @@ Public Class PremierGroupeEEerS
         End If
         Conjugaison.Text = [to]
         pos = 1
-        For bal = 0 To 5
+        For bal = 0 To If(derniereL <> "*", 5, 7)
             If (derniereL <> "*") Then
                 pos = InStr(pos + 1, Conjugaison.Text, Tav(bal))
                 lon = Tav(bal).Length
@@ -326,7 +327,7 @@ Public Class PremierGroupeEEerS
         End If
         Conjugaison.Text = [to]
         pos = 1
-        For bal = 0 To 5
+        For bal = 0 To If(derniereL <> "*", 5, 7)
             If (derniereL <> "*") Then
                 pos = InStr(pos + 1, Conjugaison.Text, Tav(bal))
                 lon = Tav(bal).Length
