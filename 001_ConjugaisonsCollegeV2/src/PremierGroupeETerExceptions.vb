@@ -27,8 +27,8 @@ Public Class PremierGroupeETerExceptions
         Dim textPresent() As String = New String() {"ète  ", "ètes ", "ète  ", "etons", "etez ", "ètent"}
         D = ""
         For ind1 As Integer = 0 To 5
-            ' Vowels, é and h take "j'". Only the first person singular (ind1 = 0) is affected.
-            If (premiereL = "a" Or premiereL = "e" Or premiereL = "i" Or premiereL = "o" Or premiereL = "u" Or premiereL = "é" Or premiereL = "h") And ind1 = 0 Then
+            ' Vowels and é take "j'". Only the first person singular (ind1 = 0) is affected.
+            If (premiereL = "a" Or premiereL = "e" Or premiereL = "i" Or premiereL = "o" Or premiereL = "u" Or premiereL = "é") And ind1 = 0 Then
                 D = D + pronom(6) + ControlChars.Tab + radical.Text + textPresent(ind1) + ControlChars.CrLf
             Else
                 D = D + pronom(ind1) + ControlChars.Tab + radical.Text + textPresent(ind1) + ControlChars.CrLf
@@ -62,7 +62,7 @@ Public Class PremierGroupeETerExceptions
 
         D = ""
         For ind1 As Integer = 0 To 5
-            If (premiereL = "a" Or premiereL = "e" Or premiereL = "i" Or premiereL = "o" Or premiereL = "u" Or premiereL = "é" Or premiereL = "h") And ind1 = 0 Then
+            If (premiereL = "a" Or premiereL = "e" Or premiereL = "i" Or premiereL = "o" Or premiereL = "u" Or premiereL = "é") And ind1 = 0 Then
                 D = D + pronom(6) + ControlChars.Tab + radical.Text + textImparfait(ind1) + ControlChars.CrLf
             Else
                 D = D + pronom(ind1) + ControlChars.Tab + radical.Text + textImparfait(ind1) + ControlChars.CrLf
@@ -91,7 +91,7 @@ Public Class PremierGroupeETerExceptions
         Dim textFutur() As String = New String() {"èterai ", "èteras ", "ètera  ", "èterons", "èterez ", "èteront"}
         D = ""
         For ind1 As Integer = 0 To 5
-            If (premiereL = "a" Or premiereL = "e" Or premiereL = "i" Or premiereL = "o" Or premiereL = "u" Or premiereL = "é" Or premiereL = "h") And ind1 = 0 Then
+            If (premiereL = "a" Or premiereL = "e" Or premiereL = "i" Or premiereL = "o" Or premiereL = "u" Or premiereL = "é") And ind1 = 0 Then
                 D = D + pronom(6) + ControlChars.Tab + radical.Text + textFutur(ind1) + ControlChars.CrLf
             Else
                 D = D + pronom(ind1) + ControlChars.Tab + radical.Text + textFutur(ind1) + ControlChars.CrLf
@@ -144,7 +144,7 @@ Public Class PremierGroupeETerExceptions
         Dim textPasseSimple() As String = New String() {"etai   ", "etas   ", "eta    ", "etâmes ", "etâtes ", "etèrent"}
         D = ""
         For ind1 As Integer = 0 To 5
-            If (premiereL = "a" Or premiereL = "e" Or premiereL = "i" Or premiereL = "o" Or premiereL = "u" Or premiereL = "é" Or premiereL = "h") And ind1 = 0 Then
+            If (premiereL = "a" Or premiereL = "e" Or premiereL = "i" Or premiereL = "o" Or premiereL = "u" Or premiereL = "é") And ind1 = 0 Then
                 D = D + pronom(6) + ControlChars.Tab + radical.Text + textPasseSimple(ind1) + ControlChars.CrLf
             Else
                 D = D + pronom(ind1) + ControlChars.Tab + radical.Text + textPasseSimple(ind1) + ControlChars.CrLf

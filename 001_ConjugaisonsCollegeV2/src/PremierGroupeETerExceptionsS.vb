@@ -15,8 +15,7 @@ Public Class PremierGroupeETerExceptionsS
 
         'déclaration des constantes
         Const TERMINAISON As Integer = 6
-        ' Index 6 is the elided pronoun. It replaces index 0 when the verb starts with a vowel or
-        ' h.
+        ' Index 6 is the elided pronoun. It replaces index 0 when the verb starts with a vowel.
         Const PRONOM As Integer = 7
 
         'Déclaration des variables
@@ -50,7 +49,7 @@ Public Class PremierGroupeETerExceptionsS
         cpt = 0
         Do
             'si le verbe commence par une voyelle
-            If (premiereL = "a" Or premiereL = "e" Or premiereL = "i" Or premiereL = "o" Or premiereL = "u" Or premiereL = "é" Or premiereL = "h") And cpt = 0 Then
+            If (premiereL = "a" Or premiereL = "e" Or premiereL = "i" Or premiereL = "o" Or premiereL = "u" Or premiereL = "é") And cpt = 0 Then
                 ' Only the first person (cpt = 0) takes the elided pronoun, e.g. "acheter" gives
                 ' "que j'" and "achète".
                 ligne = ligne + Pron(6) + ControlChars.Tab + radical.Text + Fin(cpt) + ControlChars.CrLf
@@ -114,7 +113,7 @@ Public Class PremierGroupeETerExceptionsS
         cpt = 0
         Do
             'si le verbe commence par une voyelle
-            If (premiereL = "a" Or premiereL = "e" Or premiereL = "i" Or premiereL = "o" Or premiereL = "u" Or premiereL = "é" Or premiereL = "h") And cpt = 0 Then
+            If (premiereL = "a" Or premiereL = "e" Or premiereL = "i" Or premiereL = "o" Or premiereL = "u" Or premiereL = "é") And cpt = 0 Then
                 ligne = ligne + Pron(6) + ControlChars.Tab + radical.Text + Fin(cpt) + ControlChars.CrLf
             Else
                 ligne = ligne + Pron(cpt) + ControlChars.Tab + radical.Text + Fin(cpt) + ControlChars.CrLf
@@ -293,7 +292,7 @@ Public Class PremierGroupeETerExceptionsS
         cpt = 0
         Do
             'si le verbe commence par une voyelle
-            If (premiereL = "a" Or premiereL = "e" Or premiereL = "i" Or premiereL = "o" Or premiereL = "u" Or premiereL = "é" Or premiereL = "h") And cpt = 0 Then
+            If (premiereL = "a" Or premiereL = "e" Or premiereL = "i" Or premiereL = "o" Or premiereL = "u" Or premiereL = "é") And cpt = 0 Then
                 ligne = ligne + Pron(6) + ControlChars.Tab + radical.Text + Fin(cpt) + ControlChars.CrLf
             Else
                 ligne = ligne + Pron(cpt) + ControlChars.Tab + radical.Text + Fin(cpt) + ControlChars.CrLf
