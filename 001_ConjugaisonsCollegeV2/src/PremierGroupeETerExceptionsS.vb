@@ -280,13 +280,13 @@ Public Class PremierGroupeETerExceptionsS
         Fin(5) = "èteraient"  'ils/elles
 
         Pron = New String(PRONOM - 1) {}
-        Pron(0) = "que je " + ControlChars.Tab + ControlChars.Tab
-        Pron(1) = "que tu " + ControlChars.Tab + ControlChars.Tab
-        Pron(2) = "qu'il, elle, on "
-        Pron(3) = "que nous " + ControlChars.Tab
-        Pron(4) = "que vous " + ControlChars.Tab
-        Pron(5) = "qu'ils, elles " + ControlChars.Tab
-        Pron(6) = "que j' " + ControlChars.Tab + ControlChars.Tab
+        Pron(0) = "je " + ControlChars.Tab + ControlChars.Tab
+        Pron(1) = "tu " + ControlChars.Tab + ControlChars.Tab
+        Pron(2) = "il, elle, on "
+        Pron(3) = "nous " + ControlChars.Tab
+        Pron(4) = "vous " + ControlChars.Tab
+        Pron(5) = "ils, elles " + ControlChars.Tab
+        Pron(6) = "j' " + ControlChars.Tab + ControlChars.Tab
 
         ligne = ""
         cpt = 0
