@@ -77,7 +77,7 @@ Public Class PremierGroupeElerExceptionsS
         Dim pron2() As String = New String(5) {}
         Dim terminaisons() As String = New String(5) {}
         Dim pro2() As String = New String(6) {"que je " & vbTab & vbTab, "que tu " & vbTab & vbTab, "qu'il, elle, on ", "que nous " & vbTab, "que vous " & vbTab, "qu'ils, elles " & vbTab, "que j' " & vbTab & vbTab} 'Les phrases
-        ' Endings are padded to nine characters; the colouring below takes the eight characters
+        ' Endings are padded to nine characters; the colouring below takes the nine characters
         ' just before each line break.
         terminaisons(0) = "elasse   "
         terminaisons(1) = "elasses  "
@@ -108,7 +108,7 @@ Public Class PremierGroupeElerExceptionsS
         Do While deb <> 0
             deb = InStr(deb + 1, Conjugaison.Text, vbLf)
             If deb = 0 Then Exit Do
-            Conjugaison.Select(deb - 9, 8)
+            Conjugaison.Select(deb - 10, 9)
             Conjugaison.SelectionColor = Color.Red
         Loop
     End Sub
@@ -271,7 +271,7 @@ Public Class PremierGroupeElerExceptionsS
     End Sub
 
     ''' <summary>
-    ''' Same layout as present_Click; endings are padded to nine characters and the last eight
+    ''' Same layout as present_Click; endings are padded to nine characters and the last nine
     ''' before each line break are coloured.
     ''' </summary>
     Private Sub presentC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles presentC.Click
@@ -313,7 +313,7 @@ Public Class PremierGroupeElerExceptionsS
         Do While deb <> 0
             deb = InStr(deb + 1, Conjugaison.Text, vbLf)
             If deb = 0 Then Exit Do
-            Conjugaison.Select(deb - 9, 8)
+            Conjugaison.Select(deb - 10, 9)
             Conjugaison.SelectionColor = Color.Red
         Loop
     End Sub
