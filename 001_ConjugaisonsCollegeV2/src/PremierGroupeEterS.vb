@@ -42,7 +42,7 @@ Public Class PremierGroupeEterS
         'imparfait du subjonctif
         Dim i, pos As Integer
         Dim trait As String
-        Dim terminaison() As String = {"asse  ", "asses ", "ât    ", "assions", "assiez", "assent"}
+        Dim terminaison() As String = {"asse   ", "asses  ", "ât     ", "assions", "assiez ", "assent "}
         Dim auxi() As String = {"que je " & vbTab & vbTab, "que tu " & vbTab & vbTab, "qu'il, elle, on" & Chr(32), "que nous " & vbTab, "que vous " & vbTab, "qu'ils, elles " & vbTab, "que j' " & vbTab & vbTab}
         trait = ""
         i = 0
@@ -59,8 +59,8 @@ Public Class PremierGroupeEterS
         Do While pos <> 0
             pos = InStr(pos + 1, Me.Conjugaison.Text, Chr(10))
             If pos = 0 Then Exit Do
-            ' This colours the six characters just before each LF.
-            Conjugaison.Select(pos - 7, 6)
+            ' This colours the seven characters just before each LF.
+            Conjugaison.Select(pos - 8, 7)
             Me.Conjugaison.SelectionColor = Color.Red
         Loop
     End Sub
