@@ -1,6 +1,6 @@
 Public Class PremierGroupeGerS
     ''' <summary>
-    ''' Stem for je, tu, il and ils in the subjunctive. It is the radical with its é turned into è
+    ''' Stem for je, tu, il and ils in the present subjunctive. It is the radical with its é turned into è
     ''' when that é is second or third from the end, e.g. "protég" gives "protèg".
     ''' </summary>
     Dim radi1 As String
@@ -77,15 +77,15 @@ Public Class PremierGroupeGerS
 
         For i = 0 To 2
             If (premiereL = "a" Or premiereL = "e" Or premiereL = "i" Or premiereL = "o" Or premiereL = "u" Or premiereL = "é") And i = 0 Then
-                i2 = i2 & pro(6) & Chr(9) & radi1 & term(i) & Chr(13) + Chr(10)
+                i2 = i2 & pro(6) & Chr(9) & radical.Text & term(i) & Chr(13) + Chr(10)
             Else
-                i2 = i2 & pro(i) & Chr(9) & radi1 & term(i) & Chr(13) + Chr(10)
+                i2 = i2 & pro(i) & Chr(9) & radical.Text & term(i) & Chr(13) + Chr(10)
             End If
         Next
 
         For i = 3 To 5
             If (i = 5) Then
-                i2 = i2 & pro(i) & Chr(9) & radi1 & term(i) & Chr(13) + Chr(10)
+                i2 = i2 & pro(i) & Chr(9) & radical.Text & term(i) & Chr(13) + Chr(10)
             Else
                 i2 = i2 & pro(i) & Chr(9) & radical.Text & term(i) & Chr(13) + Chr(10)
             End If
