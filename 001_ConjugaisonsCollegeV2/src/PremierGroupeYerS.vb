@@ -11,12 +11,12 @@ Public Class PremierGroupeYerS
         Dim stemp, terminaison(5), Treduction(6) As String
         Dim i As Integer
 
-        terminaison(0) = "ie  "
-        terminaison(1) = "ies "
-        terminaison(2) = "ie  "
-        terminaison(3) = "yons"
-        terminaison(4) = "yez "
-        terminaison(5) = "ient"
+        terminaison(0) = "ie   "
+        terminaison(1) = "ies  "
+        terminaison(2) = "ie   "
+        terminaison(3) = "yions"
+        terminaison(4) = "yiez "
+        terminaison(5) = "ient "
 
         Treduction(0) = "que je 		"
         Treduction(1) = "que tu 		"
@@ -40,13 +40,13 @@ Public Class PremierGroupeYerS
         Conjugaison.Text = stemp
         Dim pos As Integer = 1
 
-        ' Each line ends with a four-character ending, padded with spaces, just before its line
+        ' Each line ends with a five-character ending, padded with spaces, just before its line
         ' feed. pos is the 1-based position of that line feed, so the ending starts at 0-based pos
-        ' - 5. This assumes the box keeps each line break as one character.
+        ' - 6. This assumes the box keeps each line break as one character.
         While pos <> 0
             pos = InStr(pos + 1, Conjugaison.Text, Chr(10))
             If pos = 0 Then Exit While
-            Conjugaison.Select(pos - 5, 4)
+            Conjugaison.Select(pos - 6, 5)
             Conjugaison.SelectionColor = Color.Red
         End While
 
@@ -175,7 +175,7 @@ Public Class PremierGroupeYerS
 
         terminaisonenvoF(0) = "errais  "
         terminaisonenvoF(1) = "errais  "
-        terminaisonenvoF(2) = "errait   "
+        terminaisonenvoF(2) = "errait  "
         terminaisonenvoF(3) = "errions "
         terminaisonenvoF(4) = "erriez  "
         terminaisonenvoF(5) = "erraient" 'envoyer
