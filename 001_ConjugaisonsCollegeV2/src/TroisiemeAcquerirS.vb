@@ -283,11 +283,13 @@ Public Class TroisiemeAcquerirS
         Dim longueur As Integer = 0
 
 
+        i = 0
         Do
             position = InStr(position + 1, Conjugaison.Text, Chr(10))
             If position = 0 Then Exit Do
-            ' Colours the last 7 characters before each line feed, where the padded ending sits.
-            Conjugaison.Select(position - 8, 8 - 1)
+            ' Colours each row's ending, counted back from its line feed by the ending's own length.
+            Conjugaison.Select(position - 1 - Len(cjg(i)), Len(cjg(i)))
+            i = i + 1
             Conjugaison.SelectionColor = Color.Red
 
         Loop
