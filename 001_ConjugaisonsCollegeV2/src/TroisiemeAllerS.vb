@@ -54,7 +54,7 @@ Public Class TroisiemeAllerS
         Do While i <> 0
             i = InStr(i + 1, Conjugaison.Text, vbLf)
             If i = 0 Then Exit Do
-            Conjugaison.Select(i - 8, 7)
+            Conjugaison.Select(i - 11, 10)
             Conjugaison.SelectionColor = Color.Red
         Loop
     End Sub
