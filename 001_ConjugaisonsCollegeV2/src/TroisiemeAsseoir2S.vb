@@ -102,7 +102,7 @@ Public Class TroisiemeAsseoir2S
         ' characters long.
         terminaisons(0) = "ièrais  "
         terminaisons(1) = "ièrais  "
-        terminaisons(2) = "ièrait   "
+        terminaisons(2) = "ièrait  "
         terminaisons(3) = "ièrions "
         terminaisons(4) = "ièriez  "
         terminaisons(5) = "ièraient"
