@@ -121,7 +121,7 @@ Public Class TroisiemeAsseoirS
 
         terminaison(0) = "oirais  "
         terminaison(1) = "oirais  "
-        terminaison(2) = "oirait   "
+        terminaison(2) = "oirait  "
         terminaison(3) = "oirions "
         terminaison(4) = "oiriez  "
         terminaison(5) = "oiraient"
