@@ -43,7 +43,7 @@ Public Class TroisiemeBattreS
         Dim i As Int32
         ' Endings are padded to nine characters, the length of "ttissions", to match the selection
         ' length below.
-        Dim Terminaison() As String = {"ttisse   ", "ttisses  ", "ttisse   ", "ttissions", "ttissiez ", "ttissent "}
+        Dim Terminaison() As String = {"ttisse   ", "ttisses  ", "ttît     ", "ttissions", "ttissiez ", "ttissent "}
         Dim Pronom() As String = {"que je " & Chr(9) & Chr(9), "que tu " & Chr(9) & Chr(9), "qu'il, elle, on ", "que nous " & Chr(9), "que vous " & Chr(9), "qu'ils, elles " & Chr(9), "que j' " & Chr(9) & Chr(9)}
         Dim Conju As String = ""
         i = 0
@@ -131,7 +131,7 @@ Public Class TroisiemeBattreS
     Private Sub presentC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles presentC.Click
         Dim i As Int32
         'Présent du conditionnel
-        Dim Terminaison() As String = {"ttrais  ", "ttrais  ", "ttrait  ", "ttrions ", "ttriez ", "ttraient"}
+        Dim Terminaison() As String = {"ttrais  ", "ttrais  ", "ttrait  ", "ttrions ", "ttriez  ", "ttraient"}
         Dim Pronom() As String = {"je " & Chr(9) & Chr(9), "tu " & Chr(9) & Chr(9), "il, elle, on ", "nous " & Chr(9), "vous " & Chr(9), "ils, elles " & Chr(9), "j' " & Chr(9) & Chr(9)}
         Dim Conju As String = ""
         i = 0
