@@ -13,7 +13,7 @@ Public Class TroisiemeConclureS
         Dim affichage, personne(5) As String
         ' Every ending is padded to 5 characters so the fixed-width selection below colours
         ' exactly the ending on each line.
-        personne(0) = "ue   " : personne(1) = "es   " : personne(2) = "ue   " : personne(3) = "uions"
+        personne(0) = "ue   " : personne(1) = "ues  " : personne(2) = "ue   " : personne(3) = "uions"
         personne(4) = "uiez " : personne(5) = "uent "
         Dim sujet(6) As String
         sujet(0) = "que je " & vbTab & vbTab : sujet(1) = "que tu " & vbTab & vbTab : sujet(2) = "qu'il, elle, on " : sujet(3) = "que nous " & vbTab
