@@ -137,7 +137,7 @@ Public Class TroisiemeCourir
 
 
         For i = 0 To 5
-            If (premiereL = "a" Or premiereL = "e" Or premiereL = "i" Or premiereL = "0" Or premiereL = "u" Or premiereL = "é") And i = 0 Then
+            If (premiereL = "a" Or premiereL = "e" Or premiereL = "i" Or premiereL = "o" Or premiereL = "u" Or premiereL = "é") And i = 0 Then
                 ConjugueP = ConjugueP & pronom(6) & vbTab & radical.Text & marqueTemps(i) & vbNewLine
             Else
                 ConjugueP = ConjugueP & pronom(i) & vbTab & radical.Text & marqueTemps(i) & vbNewLine
