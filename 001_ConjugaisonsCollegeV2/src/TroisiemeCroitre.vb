@@ -238,7 +238,7 @@ Public Class TroisiemeCroitre
                 monChamp = monChamp & pronomM(i) & Chr(9) & terminaison(i) & participe.Text & vbCrLf
             Next
             ' Agreement adds "e" for elle, "s" for nous, vous and ils (indexes 4 to 6), and "es"
-            ' for elles. For example, "décroître*" gives "elle est décrûe".
+            ' for elles. For example, "décroître*" gives "elle est décrue".
             monChamp = monChamp & pronomM(3) & Chr(9) & terminaison(3) & participe.Text & "e" & vbCrLf
             For i = 4 To 6
                 monChamp = monChamp & pronomM(i) & Chr(9) & terminaison(i) & participe.Text & "s" & vbCrLf
@@ -556,9 +556,10 @@ Public Class TroisiemeCroitre
         ' "accr" and "croître" gives "cr". An infinitive shorter than 5 characters makes Substring
         ' throw.
         radical.Text = infinitif.Text.Substring(0, Len(infinitif.Text) - 5)
-        ' The participle is the stem plus "û": "cr" gives "crû". The ending tables depend on
-        ' radical holding the stem without "oî".
-        participe.Text = radical.Text & "û"
+        ' The participle is the stem plus "û" for croître and recroître, plus "u" for the others:
+        ' "cr" gives "crû", "accr" gives "accru". The ending tables depend on radical holding the
+        ' stem without "oî".
+        participe.Text = radical.Text & If(infinitif.Text = "croître" Or infinitif.Text = "recroître", "û", "u")
         premiereL = infinitif.Text.Substring(0, 1)
     End Sub
 
@@ -576,7 +577,7 @@ Public Class TroisiemeCroitre
             infinitif.Text = Aconjuguer
         End If
         radical.Text = infinitif.Text.Substring(0, Len(infinitif.Text) - 5)
-        participe.Text = radical.Text & "û"
+        participe.Text = radical.Text & If(infinitif.Text = "croître" Or infinitif.Text = "recroître", "û", "u")
         premiereL = infinitif.Text.Substring(0, 1)
 
     End Sub

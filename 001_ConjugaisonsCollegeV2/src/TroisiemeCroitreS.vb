@@ -317,7 +317,7 @@ Public Class TroisiemeCroitreS
         ' Drops the five letters of "oître": "croître" (7 characters) gives radical "cr" and
         ' participle "crû".
         radical.Text = infinitif.Text.Substring(0, Len(infinitif.Text) - 5)
-        participe.Text = radical.Text + "û"
+        participe.Text = radical.Text + If(infinitif.Text = "croître" Or infinitif.Text = "recroître", "û", "u")
         premiereL = infinitif.Text.Substring(0, 1)
     End Sub
 
@@ -335,7 +335,7 @@ Public Class TroisiemeCroitreS
             infinitif.Text = Verbe
         End If
         radical.Text = infinitif.Text.Substring(0, Len(infinitif.Text) - 5)
-        participe.Text = radical.Text + "û"
+        participe.Text = radical.Text + If(infinitif.Text = "croître" Or infinitif.Text = "recroître", "û", "u")
         premiereL = infinitif.Text.Substring(0, 1)
 
     End Sub
