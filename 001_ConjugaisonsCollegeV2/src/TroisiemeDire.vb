@@ -8,7 +8,7 @@ Public Class TroisiemeDire
         Dim affiche As String
         ' Every ending is padded to five characters so that one fixed offset in the colouring loop
         ' covers each of them, including "isent".
-        Dim terminaison() As String = {"is   ", "is   ", "it   ", "isons", "ites ", "isent"}
+        Dim terminaison() As String = {"is   ", "is   ", "it   ", "isons", If(infinitif.Text = "dire" Or infinitif.Text = "redire", "ites ", "isez "), "isent"}
         affiche = ""
         For x = 0 To 5
             ' Only the first person elides: "interdire" gives "j'interdis", while the other five
@@ -89,7 +89,7 @@ Public Class TroisiemeDire
     Private Sub imperatif_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles imperatif.Click
         Dim x As Integer
         Dim affiche As String
-        Dim terminaison() As String = {"is   ", "isons", "ites "}
+        Dim terminaison() As String = {"is   ", "isons", If(infinitif.Text = "dire" Or infinitif.Text = "redire", "ites ", "isez ")}
         affiche = ""
         For x = 0 To 2
             ' The imperative has no pronouns, so each line is only radical plus ending, and the
