@@ -191,7 +191,7 @@ Public Class TroisiemeMouvoirS
         Do Until texte = 0
             texte = InStr(texte + 1, Conjugaison.Text, Chr(10))
             If texte = 0 Then Exit Do
-            Conjugaison.Select(texte - 9, 8)
+            Conjugaison.Select(texte - 10, 9)
             Conjugaison.SelectionColor = Color.Red
         Loop
     End Sub
