@@ -192,7 +192,7 @@ Public Class TroisiemeNaitreS
             If position = 0 Then
                 Exit While
             End If
-            Conjugaison.Select(position - 9, 8)
+            Conjugaison.Select(position - 10, 9)
             Conjugaison.SelectionColor = Color.Red
         End While
     End Sub
