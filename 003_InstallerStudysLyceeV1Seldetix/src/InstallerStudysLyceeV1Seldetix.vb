@@ -333,7 +333,7 @@ Public Class InstallerStudysLyceeV1Seldetix
         Catch ex As Exception
             MessageBox.Show("Une erreur est survenue lors du téléchargement" & vbCrLf & ex.Message, "Erreur", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
-            supprimerRepertoire(depot)
+            If My.Computer.FileSystem.FileExists(depot) Then My.Computer.FileSystem.DeleteFile(depot)
 
             Return False
 
@@ -346,10 +346,6 @@ Public Class InstallerStudysLyceeV1Seldetix
 
         Try
             Me.ProgressBar1.Value = e.ProgressPercentage
-            If e.ProgressPercentage = 100 Then
-                fichierTelecharge = True
-
-            End If
         Catch ex As Exception
             MsgBox("progresschanged")
         End Try

@@ -344,7 +344,7 @@ Public Class InstallerStudysV3Seldetix
             Return True
         Catch ex As Exception
             MessageBox.Show("Une erreur est survenue lors du téléchargement" & vbCrLf & ex.Message, "Erreur", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            supprimerRepertoire(depot)
+            If My.Computer.FileSystem.FileExists(depot) Then My.Computer.FileSystem.DeleteFile(depot)
             Return False
         End Try
     End Function
@@ -352,9 +352,6 @@ Public Class InstallerStudysV3Seldetix
     Private Sub downloadFile_ProgressChanged(ByVal sender As Object, ByVal e As System.Net.DownloadProgressChangedEventArgs)
         Try
             ProgressBar1.Value = e.ProgressPercentage
-            If e.ProgressPercentage = 100 Then
-                fichierTelecharge = True
-            End If
         Catch ex As Exception
             MsgBox("progresschanged")
         End Try
