@@ -63,6 +63,13 @@ Public Class ChercherRemplacerDG
         Dim endChar As Integer
         Dim searchMode As RichTextBoxFinds
 
+        ' Replace All covers the whole text, so the search begins at the end opposite the direction.
+        If RBHaut.Checked Then
+            Editeur.RichTextBox1.Select(Editeur.RichTextBox1.TextLength, 0)
+        Else
+            Editeur.RichTextBox1.Select(0, 0)
+        End If
+
         ' findResult starts at 0, the Integer default, so the loop runs at least once.
         Do Until findResult = -1
             searchMode = SetSearchMode()
