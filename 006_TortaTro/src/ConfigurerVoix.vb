@@ -2,6 +2,9 @@ Imports Microsoft.Speech.Synthesis
 
 Public Class ConfigurerVoix
 
+    Private voixAnglais As String = "Microsoft Server Speech Text to Speech Voice (en-GB, Hazel)"
+    Private chargementTermine As Boolean = False
+
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
@@ -24,7 +27,7 @@ Public Class ConfigurerVoix
             Case "Français-FR"
                 Voix = "Microsoft Server Speech Text to Speech Voice (fr-FR, Hortense)"
             Case "Anglais"
-                Voix = "Microsoft Server Speech Text to Speech Voice (en-GB, Hazel)"
+                Voix = voixAnglais
             Case "Espagnol"
                 Voix = "Microsoft Server Speech Text to Speech Voice (es-ES, Helena)"
             Case "Allemand"
@@ -79,6 +82,7 @@ Public Class ConfigurerVoix
                         If Voix = info.Name Then ChoixVoix.SelectedIndex = ChoixVoix.Items.IndexOf("Français-CA")
                     End If
                 Case "en"
+                    voixAnglais = info.Name
                     ChoixVoix.Items.Add("Anglais")
                     If Voix = info.Name Then ChoixVoix.SelectedIndex = ChoixVoix.Items.IndexOf("Anglais")
                 Case "es"
@@ -94,22 +98,26 @@ Public Class ConfigurerVoix
             End Select
 
         Next
+        synthesizer.Dispose()
         '--------------------------------------'
         TrackBarVitesse.Value = vitesseLecture
         TrackBarVolume.Value = volumeLecture
+        FondO.Checked = fond
+        FondN.Checked = Not fond
+        chargementTermine = True
 
     End Sub
 
 
     Private Sub FondN_CheckedChanged(sender As Object, e As EventArgs) Handles FondN.CheckedChanged
-        fond = False
+        If chargementTermine Then fond = False
     End Sub
 
     ''' <summary>
-    ''' This also runs when the designer checks FondO while building the form, so fond becomes True.
+    ''' This also runs when the designer checks FondO while building the form; fond is only written after Load.
     ''' </summary>
     Private Sub FondO_CheckedChanged(sender As Object, e As EventArgs) Handles FondO.CheckedChanged
-        fond = True
+        If chargementTermine Then fond = True
     End Sub
 
     ''' <summary>

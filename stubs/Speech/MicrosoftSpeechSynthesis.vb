@@ -13,6 +13,7 @@ Imports System.Threading
 Namespace Microsoft.Speech.Synthesis
 
     Public Class SpeechSynthesizer
+        Implements IDisposable
 
         Public Event SpeakStarted As EventHandler(Of SpeakStartedEventArgs)
         Public Event SpeakProgress As EventHandler(Of SpeakProgressEventArgs)
@@ -104,6 +105,11 @@ Namespace Microsoft.Speech.Synthesis
                 Catch ex As InvalidOperationException
                 End Try
             End SyncLock
+        End Sub
+
+        ''' <summary>Stops what is being read or queued; the synthesizer holds nothing else.</summary>
+        Public Sub Dispose() Implements IDisposable.Dispose
+            SpeakAsyncCancelAll()
         End Sub
 
         ''' <summary>Stops the running espeak-ng where it is, and the reading's clock.</summary>
