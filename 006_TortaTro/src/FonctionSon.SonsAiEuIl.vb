@@ -34,7 +34,7 @@ Partial Module FonctionSon
         Dim ce_ai_e_accent As String = "ai[^aeiouyéèêëï]é|ai[^aeiouyéèêëï]er\b|ai[^aeiouyéèêëï]ez\b|ai[^aeiouyéèêëï]et\b|ai[^aeiouyéèêëï]ets\b"
         Dim ce_ai_e_accent_é As String = "aissé|aisser\b|aissez\b|aisset\b|aissets\b|aiché|aicher\b|aichez\b|aichet\b|aichets\b|aigné|aigner\b|aignez\b|aignet\b|aignets\b"
         Dim ce_ayé As String = "ayé|ayer\b|ayez\b|ayet\b|ayets\b"
-        Dim ce_e_accent As String = "ei[^aeiouyéèêëï]é|ei[^aeiouyéèêëï]er\b|ei[^eeiouyéèêëï]ez\b|ei[^aeiouyéèêëï]et\b|ei[^aeiouyéèêëï]ets\b"
+        Dim ce_e_accent As String = "ei[^aeiouyéèêëï]é|ei[^aeiouyéèêëï]er\b|ei[^aeiouyéèêëï]ez\b|ei[^aeiouyéèêëï]et\b|ei[^aeiouyéèêëï]ets\b"
         Dim ce_aigù As String = "aigu|aigri|ays|aisi"
         Dim ce_aim2 As String = "enne[^i]|enne\b|enna|emn"
         Dim ce_ayt As String = "[^u]eil"

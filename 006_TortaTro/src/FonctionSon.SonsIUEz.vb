@@ -286,7 +286,7 @@ Partial Module FonctionSon
         Dim es_E5 As String = "aissé|aisser\b|aissez\b|aisset\b|aissets\b|aiché|aicher\b|aichez\b|aichet\b|aichets\b|" _
                             & "aigné|aigner\b|aignez\b|aignet\b|aignets\b"
         Dim es_E6 As String = "ayé|ayer\b|ayez\b|ayet\b|ayets\b"
-        Dim es_E7 As String = "ei[^aeiouyéèêëï]é|ei[^aeiouyéèêëï]er\b|ei[^eeiouyéèêëï]ez\b|ei[^aeiouyéèêëï]et\b|ei[^aeiouyéèêëï]ets\b"
+        Dim es_E7 As String = "ei[^aeiouyéèêëï]é|ei[^aeiouyéèêëï]er\b|ei[^aeiouyéèêëï]ez\b|ei[^aeiouyéèêëï]et\b|ei[^aeiouyéèêëï]ets\b"
         Dim es_E8 As String = "eillé|eiller\b|eillez\b|eillet\b|eillets\b|eigné|eigner\b|eignez\b|eignets\b|eignet\b"
         Dim es_E9 As String = "ê[^aeiouyéèêëï]é|ê[^aeiouyéèêëï]er\b|ê[^aeiouyéèêëï]ez\b|ê[^aeiouyéèêëï]et\b|ê[^aeiouyéèêëï]ets\b"
         Dim es_Ea As String = "êché|êcher\b|êchez\b|êchet\b|êchets\b|êtré|êtrer\b|êtrez\b|êtret\b|êtrets\b"
