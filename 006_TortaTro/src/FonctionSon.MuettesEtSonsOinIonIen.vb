@@ -243,7 +243,7 @@ Partial Module FonctionSon
                                                     ' For "tous", the final "s" is coloured silent only
                                                     ' when the next word is in list_tous. Otherwise the
                                                     ' word is left uncoloured.
-                                                    If Not list_tous.Contains(mots(num_mot + 1)) Then GoTo suite
+                                                    If num_mot >= UBound(mots) OrElse Not list_tous.Contains(mots(num_mot + 1)) Then GoTo suite
                                                 End If
                                                 Dim muette As Long = m.Index
                                                 muette += placeMots(num_mot)
