@@ -478,7 +478,7 @@ prochain:
                 colorier(v2, 1, phoneme.CouleurL.BackColor)
                 m = m.NextMatch
             End If
-            m = Regex.Match(mot, "[^l]l[^l]", RegexOptions.IgnoreCase)
+            m = Regex.Match(mot, "[^l]l(?=[^l])", RegexOptions.IgnoreCase)
             While m.Success  ' cas ll encadré
                 ' Mid is 1-based, so Mid(mot, m.Index, 2) reads the two letters before the l;
                 ' after ai, ei or ui the l belongs to the vowel sound and is left uncoloured.

@@ -61,7 +61,7 @@ Partial Module FonctionSon
             End If
             ' The m sits one letter after the match start, so for "ami" the match "ami" at 0
             ' shades index 1.
-            m = Regex.Match(mot, "[aâàeéèêiîïoôuùûy]m[aâàeéèêiîïoôuùûy]|[aâàeéèêiîïoôuùûy]m\b", RegexOptions.IgnoreCase)
+            m = Regex.Match(mot, "[aâàeéèêiîïoôuùûy]m(?=[aâàeéèêiîïoôuùûy])|[aâàeéèêiîïoôuùûy]m\b", RegexOptions.IgnoreCase)
             While m.Success
                 Dim position As Long = m.Index + 1
                 position += placeMots(i)
@@ -102,7 +102,7 @@ Partial Module FonctionSon
                     colorier(position, 1, phoneme.CouleurN.BackColor)
                 End If
 
-                m = Regex.Match(mot, "[aàâeéèêiîïoôuùûy]n[aàâeéèêiîïoôuùûœy]", RegexOptions.IgnoreCase) 'N entre voyelles
+                m = Regex.Match(mot, "[aàâeéèêiîïoôuùûy]n(?=[aàâeéèêiîïoôuùûœy])", RegexOptions.IgnoreCase) 'N entre voyelles
                 While m.Success
                     Dim position As Long = m.Index + 1
                     position += placeMots(i)
@@ -384,7 +384,7 @@ Partial Module FonctionSon
     Sub traitementZ()
         For i = 0 To UBound(mots)
             Dim mot As String = mots(i)
-            m = Regex.Match(mot, "[aeéèêiîïoôuùûy]s[aeéèêiîïoôuùûy]", RegexOptions.IgnoreCase)
+            m = Regex.Match(mot, "[aeéèêiîïoôuùûy]s(?=[aeéèêiîïoôuùûy])", RegexOptions.IgnoreCase)
             While m.Success
                 Dim position As Long = m.Index + 1
                 position += placeMots(i)
