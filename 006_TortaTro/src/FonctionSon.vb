@@ -151,7 +151,7 @@ Partial Module FonctionSon
         ' context and stays uncoloured. "an" before a vowel or another n ("banane", "panne") is
         ' left out. In "chambre", "am[bp]" matches at 2.
         Dim reg_an As String = "\ban\b|an\b|an[^aeéêèëiïouyn]|" +
-                    "am[bp]|em[bp]|\bemm|\bremm"
+                    "am[bp]|em[bp]|\bemm|(?<=\br)emm"
         Dim mot, redu As String
         Dim carac As Long
         For r = 0 To UBound(mots)
