@@ -139,12 +139,13 @@ Partial Module FonctionSon
         With Editeur.RichTextBox1
             .SelectionStart = debut
             .SelectionLength = tailleson
+            Dim police As Font = If(.SelectionFont, .Font)
             ' New Font(font, style) replaces the whole style, so italic or other styles on these
             ' letters are dropped. The three tests exclude one another. With neither box ticked,
             ' the font is left as it was.
-            If phoneme.gras.Checked = True And phoneme.souligne.Checked = False Then .SelectionFont = New Font(.SelectionFont, FontStyle.Bold)
-            If phoneme.souligne.Checked = True And phoneme.gras.Checked = False Then .SelectionFont = New Font(.SelectionFont, FontStyle.Underline)
-            If phoneme.souligne.Checked = True And phoneme.gras.Checked = True Then .SelectionFont = New Font(.SelectionFont, FontStyle.Underline Or FontStyle.Bold)
+            If phoneme.gras.Checked = True And phoneme.souligne.Checked = False Then .SelectionFont = New Font(police, FontStyle.Bold)
+            If phoneme.souligne.Checked = True And phoneme.gras.Checked = False Then .SelectionFont = New Font(police, FontStyle.Underline)
+            If phoneme.souligne.Checked = True And phoneme.gras.Checked = True Then .SelectionFont = New Font(police, FontStyle.Underline Or FontStyle.Bold)
             ' With the colour box off, only the font style marks the sound.
             If phoneme.col.Checked = True Then .SelectionColor = couleur
             .SelectionLength = 0
@@ -173,7 +174,7 @@ Partial Module FonctionSon
             .SelectionLength = tailleson
             ' Marks by underline only, and the colour argument plays no part. Replacing the style
             ' drops any bold already on these letters.
-            .SelectionFont = New Font(.SelectionFont, FontStyle.Underline)
+            .SelectionFont = New Font(If(.SelectionFont, .Font), FontStyle.Underline)
             .SelectionLength = 0
         End With
         SuspendreEchoCar = False

@@ -324,11 +324,12 @@ Module FonctionSon2
         With Editeur.RichTextBox1
             .SelectionStart = debut
             .SelectionLength = tailleson
-            If Phoneme2.gras.Checked = True And Phoneme2.souligne.Checked = False Then .SelectionFont = New Font(.SelectionFont, FontStyle.Bold)
-            If Phoneme2.souligne.Checked = True And Phoneme2.gras.Checked = False Then .SelectionFont = New Font(.SelectionFont, FontStyle.Underline)
+            Dim police As Font = If(.SelectionFont, .Font)
+            If Phoneme2.gras.Checked = True And Phoneme2.souligne.Checked = False Then .SelectionFont = New Font(police, FontStyle.Bold)
+            If Phoneme2.souligne.Checked = True And Phoneme2.gras.Checked = False Then .SelectionFont = New Font(police, FontStyle.Underline)
             ' The three tests exclude one another. With neither box ticked, the font is left
             ' unchanged. A new style replaces italic or any other style already there.
-            If Phoneme2.souligne.Checked = True And Phoneme2.gras.Checked = True Then .SelectionFont = New Font(.SelectionFont, FontStyle.Underline Or FontStyle.Bold)
+            If Phoneme2.souligne.Checked = True And Phoneme2.gras.Checked = True Then .SelectionFont = New Font(police, FontStyle.Underline Or FontStyle.Bold)
             If Phoneme2.col.Checked = True Then .SelectionColor = couleur
             .SelectionLength = 0
         End With
