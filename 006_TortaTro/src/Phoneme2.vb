@@ -24,7 +24,7 @@ Public Class Phoneme2
     ''' </summary>
     Private Sub CouleurMuette_Click(sender As Object, e As EventArgs) Handles CouleurMuette.Click
         Dim couleurUtilisateur As New ColorDialog
-        couleurUtilisateur.ShowDialog()
+        If couleurUtilisateur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         ' The swatch is set first, and the shared value and palette are copied from it, so all
         ' three always match.
         CouleurMuette.BackColor = couleurUtilisateur.Color
@@ -233,85 +233,85 @@ Public Class Phoneme2
     ''' </summary>
     Private Sub CouleurBR_Click(sender As Object, e As EventArgs) Handles CouleurBR.Click
         Dim couleurUtilisateur As New ColorDialog
-        couleurUtilisateur.ShowDialog()
+        If couleurUtilisateur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurBR.BackColor = couleurUtilisateur.Color
     End Sub
 
     Private Sub CouleurCR_Click(sender As Object, e As EventArgs) Handles CouleurCR.Click
         Dim couleurUtilisateur As New ColorDialog
-        couleurUtilisateur.ShowDialog()
+        If couleurUtilisateur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurCR.BackColor = couleurUtilisateur.Color
     End Sub
 
     Private Sub CouleurDR_Click(sender As Object, e As EventArgs) Handles CouleurDR.Click
         Dim couleurUtilisateur As New ColorDialog
-        couleurUtilisateur.ShowDialog()
+        If couleurUtilisateur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurDR.BackColor = couleurUtilisateur.Color
     End Sub
 
     Private Sub CouleurFR_Click(sender As Object, e As EventArgs) Handles CouleurFR.Click
         Dim couleurUtilisateur As New ColorDialog
-        couleurUtilisateur.ShowDialog()
+        If couleurUtilisateur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurFR.BackColor = couleurUtilisateur.Color
     End Sub
 
     Private Sub CouleurGR_Click(sender As Object, e As EventArgs) Handles CouleurGR.Click
         Dim couleurUtilisateur As New ColorDialog
-        couleurUtilisateur.ShowDialog()
+        If couleurUtilisateur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurGR.BackColor = couleurUtilisateur.Color
     End Sub
 
     Private Sub CouleurPR_Click(sender As Object, e As EventArgs) Handles CouleurPR.Click
         Dim couleurUtilisateur As New ColorDialog
-        couleurUtilisateur.ShowDialog()
+        If couleurUtilisateur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurPR.BackColor = couleurUtilisateur.Color
     End Sub
 
     Private Sub CouleurTR_Click(sender As Object, e As EventArgs) Handles CouleurTR.Click
         Dim couleurUtilisateur As New ColorDialog
-        couleurUtilisateur.ShowDialog()
+        If couleurUtilisateur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurTR.BackColor = couleurUtilisateur.Color
     End Sub
 
     Private Sub CouleurVR_Click(sender As Object, e As EventArgs) Handles CouleurVR.Click
         Dim couleurUtilisateur As New ColorDialog
-        couleurUtilisateur.ShowDialog()
+        If couleurUtilisateur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurVR.BackColor = couleurUtilisateur.Color
     End Sub
 
     Private Sub CouleurBL_Click(sender As Object, e As EventArgs) Handles CouleurBL.Click
         Dim couleurUtilisateur As New ColorDialog
-        couleurUtilisateur.ShowDialog()
+        If couleurUtilisateur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurBL.BackColor = couleurUtilisateur.Color
     End Sub
 
     Private Sub CouleurCL_Click(sender As Object, e As EventArgs) Handles CouleurCL.Click
         Dim couleurUtilisateur As New ColorDialog
-        couleurUtilisateur.ShowDialog()
+        If couleurUtilisateur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurCL.BackColor = couleurUtilisateur.Color
     End Sub
 
     Private Sub CouleurFL_Click(sender As Object, e As EventArgs) Handles CouleurFL.Click
         Dim couleurUtilisateur As New ColorDialog
-        couleurUtilisateur.ShowDialog()
+        If couleurUtilisateur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurFL.BackColor = couleurUtilisateur.Color
     End Sub
 
     Private Sub CouleurGL_Click(sender As Object, e As EventArgs) Handles CouleurGL.Click
         Dim couleurUtilisateur As New ColorDialog
-        couleurUtilisateur.ShowDialog()
+        If couleurUtilisateur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurGL.BackColor = couleurUtilisateur.Color
     End Sub
 
     Private Sub CouleurPL_Click(sender As Object, e As EventArgs) Handles CouleurPL.Click
         Dim couleurUtilisateur As New ColorDialog
-        couleurUtilisateur.ShowDialog()
+        If couleurUtilisateur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurPL.BackColor = couleurUtilisateur.Color
     End Sub
 
     Private Sub CouleurTL_Click(sender As Object, e As EventArgs) Handles CouleurTL.Click
         Dim couleurUtilisateur As New ColorDialog
-        couleurUtilisateur.ShowDialog()
+        If couleurUtilisateur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurTL.BackColor = couleurUtilisateur.Color
     End Sub
 

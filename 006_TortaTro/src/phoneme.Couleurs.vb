@@ -453,7 +453,7 @@ Partial Public Class phoneme
     ''' </summary>
     Private Sub CouleurA_Click(sender As Object, e As EventArgs) Handles CouleurA.Click
         Dim Couleur As New ColorDialog
-        Couleur.ShowDialog()
+        If Couleur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurA.BackColor = Couleur.Color
     End Sub
 
@@ -481,205 +481,205 @@ Partial Public Class phoneme
 
     Private Sub CouleurE_Click(sender As Object, e As EventArgs) Handles CouleurE.Click
         Dim Couleur As New ColorDialog
-        Couleur.ShowDialog()
+        If Couleur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurE.BackColor = Couleur.Color
     End Sub
 
     Private Sub CouleurET_Click(sender As Object, e As EventArgs) Handles CouleurET.Click
         Dim Couleur As New ColorDialog
-        Couleur.ShowDialog()
+        If Couleur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurET.BackColor = Couleur.Color
     End Sub
 
     Private Sub CouleurAI_Click(sender As Object, e As EventArgs) Handles CouleurAI.Click
         Dim Couleur As New ColorDialog
-        Couleur.ShowDialog()
+        If Couleur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurAI.BackColor = Couleur.Color
     End Sub
 
     Private Sub CouleurO_Click(sender As Object, e As EventArgs) Handles CouleurO.Click
         Dim Couleur As New ColorDialog
-        Couleur.ShowDialog()
+        If Couleur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurO.BackColor = Couleur.Color
     End Sub
 
     Private Sub CouleurI_Click(sender As Object, e As EventArgs) Handles CouleurI.Click
         Dim Couleur As New ColorDialog
-        Couleur.ShowDialog()
+        If Couleur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurI.BackColor = Couleur.Color
     End Sub
 
     Private Sub CouleurOU_Click(sender As Object, e As EventArgs) Handles CouleurOU.Click
         Dim Couleur As New ColorDialog
-        Couleur.ShowDialog()
+        If Couleur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurOU.BackColor = Couleur.Color
     End Sub
 
     Private Sub CouleurU_Click(sender As Object, e As EventArgs) Handles CouleurU.Click
         Dim Couleur As New ColorDialog
-        Couleur.ShowDialog()
+        If Couleur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurU.BackColor = Couleur.Color
     End Sub
 
     Private Sub CouleurB_Click(sender As Object, e As EventArgs) Handles CouleurB.Click
         Dim Couleur As New ColorDialog
-        Couleur.ShowDialog()
+        If Couleur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurB.BackColor = Couleur.Color
     End Sub
 
     Private Sub CouleurS_Click(sender As Object, e As EventArgs) Handles CouleurS.Click
         Dim Couleur As New ColorDialog
-        Couleur.ShowDialog()
+        If Couleur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurS.BackColor = Couleur.Color
     End Sub
 
     Private Sub CouleurK_Click(sender As Object, e As EventArgs) Handles CouleurK.Click
         Dim Couleur As New ColorDialog
-        Couleur.ShowDialog()
+        If Couleur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurK.BackColor = Couleur.Color
     End Sub
 
     Private Sub CouleurD_Click(sender As Object, e As EventArgs) Handles CouleurD.Click
         Dim Couleur As New ColorDialog
-        Couleur.ShowDialog()
+        If Couleur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurD.BackColor = Couleur.Color
     End Sub
 
     Private Sub CouleurF_Click(sender As Object, e As EventArgs) Handles CouleurF.Click
         Dim Couleur As New ColorDialog
-        Couleur.ShowDialog()
+        If Couleur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurF.BackColor = Couleur.Color
     End Sub
 
     Private Sub CouleurG_Click(sender As Object, e As EventArgs) Handles CouleurG.Click
         Dim Couleur As New ColorDialog
-        Couleur.ShowDialog()
+        If Couleur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurG.BackColor = Couleur.Color
     End Sub
 
     Private Sub CouleurJ_Click(sender As Object, e As EventArgs) Handles CouleurJ.Click
         Dim Couleur As New ColorDialog
-        Couleur.ShowDialog()
+        If Couleur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurJ.BackColor = Couleur.Color
     End Sub
 
     Private Sub CouleurL_Click(sender As Object, e As EventArgs) Handles CouleurL.Click
         Dim Couleur As New ColorDialog
-        Couleur.ShowDialog()
+        If Couleur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurL.BackColor = Couleur.Color
     End Sub
 
     Private Sub CouleurM_Click(sender As Object, e As EventArgs) Handles CouleurM.Click
         Dim Couleur As New ColorDialog
-        Couleur.ShowDialog()
+        If Couleur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurM.BackColor = Couleur.Color
     End Sub
 
     Private Sub CouleurN_Click(sender As Object, e As EventArgs) Handles CouleurN.Click
         Dim Couleur As New ColorDialog
-        Couleur.ShowDialog()
+        If Couleur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurN.BackColor = Couleur.Color
     End Sub
 
     Private Sub CouleurGN_Click(sender As Object, e As EventArgs) Handles CouleurGN.Click
         Dim Couleur As New ColorDialog
-        Couleur.ShowDialog()
+        If Couleur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurGN.BackColor = Couleur.Color
     End Sub
 
     Private Sub CouleurP_Click(sender As Object, e As EventArgs) Handles CouleurP.Click
         Dim Couleur As New ColorDialog
-        Couleur.ShowDialog()
+        If Couleur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurP.BackColor = Couleur.Color
     End Sub
 
     Private Sub CouleurR_Click(sender As Object, e As EventArgs) Handles CouleurR.Click
         Dim Couleur As New ColorDialog
-        Couleur.ShowDialog()
+        If Couleur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurR.BackColor = Couleur.Color
     End Sub
 
     Private Sub CouleurT_Click(sender As Object, e As EventArgs) Handles CouleurT.Click
         Dim Couleur As New ColorDialog
-        Couleur.ShowDialog()
+        If Couleur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurT.BackColor = Couleur.Color
     End Sub
 
     Private Sub CouleurV_Click(sender As Object, e As EventArgs) Handles CouleurV.Click
         Dim Couleur As New ColorDialog
-        Couleur.ShowDialog()
+        If Couleur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurV.BackColor = Couleur.Color
     End Sub
 
     Private Sub CouleurZ_Click(sender As Object, e As EventArgs) Handles CouleurZ.Click
         Dim Couleur As New ColorDialog
-        Couleur.ShowDialog()
+        If Couleur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurZ.BackColor = Couleur.Color
     End Sub
 
     Private Sub CouleurCH_Click(sender As Object, e As EventArgs) Handles CouleurCH.Click
         Dim Couleur As New ColorDialog
-        Couleur.ShowDialog()
+        If Couleur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurCH.BackColor = Couleur.Color
     End Sub
 
     Private Sub CouleurING_Click(sender As Object, e As EventArgs) Handles CouleurING.Click
         Dim Couleur As New ColorDialog
-        Couleur.ShowDialog()
+        If Couleur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurING.BackColor = Couleur.Color
     End Sub
 
     Private Sub CouleurON_Click(sender As Object, e As EventArgs) Handles CouleurON.Click
         Dim Couleur As New ColorDialog
-        Couleur.ShowDialog()
+        If Couleur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurON.BackColor = Couleur.Color
     End Sub
 
     Private Sub CouleurION_Click(sender As Object, e As EventArgs) Handles CouleurION.Click
         Dim Couleur As New ColorDialog
-        Couleur.ShowDialog()
+        If Couleur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurION.BackColor = Couleur.Color
     End Sub
 
     Private Sub CouleurOI_Click(sender As Object, e As EventArgs) Handles CouleurOI.Click
         Dim Couleur As New ColorDialog
-        Couleur.ShowDialog()
+        If Couleur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurOI.BackColor = Couleur.Color
     End Sub
 
     Private Sub CouleurOIN_Click(sender As Object, e As EventArgs) Handles CouleurOIN.Click
         Dim Couleur As New ColorDialog
-        Couleur.ShowDialog()
+        If Couleur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurOIN.BackColor = Couleur.Color
     End Sub
 
     Private Sub CouleurAN_Click(sender As Object, e As EventArgs) Handles CouleurAN.Click
         Dim Couleur As New ColorDialog
-        Couleur.ShowDialog()
+        If Couleur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurAN.BackColor = Couleur.Color
     End Sub
 
     Private Sub CouleurIN_Click(sender As Object, e As EventArgs) Handles CouleurIN.Click
         Dim Couleur As New ColorDialog
-        Couleur.ShowDialog()
+        If Couleur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurIN.BackColor = Couleur.Color
     End Sub
 
     Private Sub CouleurUN_Click(sender As Object, e As EventArgs) Handles CouleurUN.Click
         Dim Couleur As New ColorDialog
-        Couleur.ShowDialog()
+        If Couleur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurUN.BackColor = Couleur.Color
     End Sub
 
     Private Sub CouleurIEN_Click(sender As Object, e As EventArgs) Handles CouleurIEN.Click
         Dim Couleur As New ColorDialog
-        Couleur.ShowDialog()
+        If Couleur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurIEN.BackColor = Couleur.Color
     End Sub
 
     Private Sub CouleurAIL_Click(sender As Object, e As EventArgs) Handles CouleurAIL.Click
         Dim Couleur As New ColorDialog
-        Couleur.ShowDialog()
+        If Couleur.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         CouleurAIL.BackColor = Couleur.Color
     End Sub
 
