@@ -1,5 +1,7 @@
 Public Class Preference
 
+    Private colorierSylInitial As Boolean
+
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         'Sauvegarde des paramètres
 
@@ -22,6 +24,7 @@ Public Class Preference
     End Sub
 
     Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
+        colorierSyl.Checked = colorierSylInitial
         DialogResult = System.Windows.Forms.DialogResult.Cancel
         Close()
 
@@ -63,22 +66,19 @@ Public Class Preference
     Private Sub CouleurSyllabe1_Click(sender As Object, e As EventArgs) Handles CouleurSyllabe1.Click
         Dim couleur As ColorDialog
         couleur = New ColorDialog()
-        couleur.ShowDialog()
-        CouleurSyllabe1.BackColor = couleur.Color
+        If couleur.ShowDialog() = System.Windows.Forms.DialogResult.OK Then CouleurSyllabe1.BackColor = couleur.Color
     End Sub
 
     Private Sub CouleurSyllabe2_Click(sender As Object, e As EventArgs) Handles CouleurSyllabe2.Click
         Dim couleur As ColorDialog
         couleur = New ColorDialog()
-        couleur.ShowDialog()
-        CouleurSyllabe2.BackColor = couleur.Color
+        If couleur.ShowDialog() = System.Windows.Forms.DialogResult.OK Then CouleurSyllabe2.BackColor = couleur.Color
     End Sub
 
     Private Sub CouleurMuettes_Click(sender As Object, e As EventArgs) Handles CouleurMuettes.Click
         Dim couleur As ColorDialog
         couleur = New ColorDialog()
-        couleur.ShowDialog()
-        CouleurMuettes.BackColor = couleur.Color
+        If couleur.ShowDialog() = System.Windows.Forms.DialogResult.OK Then CouleurMuettes.BackColor = couleur.Color
     End Sub
 
     Private Sub Preference_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -96,6 +96,7 @@ Public Class Preference
         Else
             colorierSyl.Checked = False
         End If
+        colorierSylInitial = colorierSyl.Checked
 
 
     End Sub
@@ -103,22 +104,19 @@ Public Class Preference
     Private Sub CouleurLigne1_Click(sender As Object, e As EventArgs) Handles CouleurLigne1.Click
         Dim couleur As ColorDialog
         couleur = New ColorDialog()
-        couleur.ShowDialog()
-        CouleurLigne1.BackColor = couleur.Color
+        If couleur.ShowDialog() = System.Windows.Forms.DialogResult.OK Then CouleurLigne1.BackColor = couleur.Color
     End Sub
 
     Private Sub CouleurLigne2_Click(sender As Object, e As EventArgs) Handles CouleurLigne2.Click
         Dim couleur As ColorDialog
         couleur = New ColorDialog()
-        couleur.ShowDialog()
-        CouleurLigne2.BackColor = couleur.Color
+        If couleur.ShowDialog() = System.Windows.Forms.DialogResult.OK Then CouleurLigne2.BackColor = couleur.Color
     End Sub
 
     Private Sub CouleurLigne3_Click(sender As Object, e As EventArgs) Handles CouleurLigne3.Click
         Dim couleur As ColorDialog
         couleur = New ColorDialog()
-        couleur.ShowDialog()
-        CouleurLigne3.BackColor = couleur.Color
+        If couleur.ShowDialog() = System.Windows.Forms.DialogResult.OK Then CouleurLigne3.BackColor = couleur.Color
     End Sub
 
     ''' <summary>
@@ -136,12 +134,13 @@ Public Class Preference
         CouleurLigne3.BackColor = Ligne3Defaut
         ' This fires colorierSyl_CheckedChanged when the box was checked, so SyllabeCF becomes 0.
         colorierSyl.Checked = False
+        colorierSylInitial = False
 
     End Sub
 
     ''' <summary>
-    ''' SyllabeCF changes as soon as the box is clicked, whether the dialog then ends with OK or
-    ''' Cancel.
+    ''' SyllabeCF changes as soon as the box is clicked; Cancel puts the box, and so SyllabeCF,
+    ''' back as it was when the dialog loaded or, after ParametreDefaut, as the defaults set it.
     ''' </summary>
     Private Sub colorierSyl_CheckedChanged(sender As Object, e As EventArgs) Handles colorierSyl.CheckedChanged
         If colorierSyl.Checked Then
