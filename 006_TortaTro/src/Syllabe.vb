@@ -92,10 +92,18 @@ Module Syllabe
         texte = texte.Replace(vbCr, "").Replace(vbLf, ",")
         mots = texte.Split(delimiteurs, StringSplitOptions.RemoveEmptyEntries)
         If SyllabeCF = 1 Then
-            ' In single-word mode the word starts at currentPosition, found by syllabeUnMot, and
-            ' only placeMots(0) is set.
+            ' In single-word mode texte starts at currentPosition, found by syllabeUnMot, so each
+            ' offset found in texte is shifted by it.
             ReDim placeMots(mots.Length)
             placeMots(0) = currentPosition
+            curPos = 0
+            For i = 0 To UBound(mots)
+                nPos = texte.IndexOf(mots(i), curPos)
+                If nPos <> -1 Then
+                    placeMots(i) = currentPosition + nPos
+                End If
+                curPos = nPos + Len(mots(i))
+            Next
         Else
             ReDim placeMots(mots.Length)
             curPos = 0
@@ -184,7 +192,7 @@ Module Syllabe
                                         etat = 1 : GoTo syll
                                     ElseIf (mot.Chars(ap - 2) = "a" Or mot.Chars(ap - 2) = "e" Or mot.Chars(ap - 2) = "œ") And mot.Chars(ap - 1) = "i" Then
                                         etat = 5 : GoTo syll
-                                    ElseIf ap > 2 AndAlso (mot.Chars(ap - 1) = "i" Or mot.Chars(ap - 2) = "u") And (mot.Chars(ap - 3) = "q" Or mot.Chars(ap - 3) = "g") Then
+                                    ElseIf ap > 2 AndAlso ((mot.Chars(ap - 1) = "i" Or mot.Chars(ap - 2) = "u") And (mot.Chars(ap - 3) = "q" Or mot.Chars(ap - 3) = "g")) Then
                                         etat = 1 : GoTo syll
                                     Else
                                         etat = 0 : GoTo syll
