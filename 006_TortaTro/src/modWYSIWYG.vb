@@ -22,6 +22,7 @@ Module modWYSIWYG
         Dim TWIPS As Integer, m_hDCAttrib As Integer, m_left As Integer
         Dim devmode As IntPtr = pd.DefaultPageSettings.PrinterSettings.GetHdevnames
         Dim strdevmode As String = devmode.ToString
+        modWYSIWYG.NativeMethods.GlobalFree(devmode)
         With pd.DefaultPageSettings.PrinterSettings
             m_hDCAttrib = modWYSIWYG.NativeMethods.CreateDC(strdevmode, .PrinterName, 0, 0)
         End With
@@ -54,6 +55,7 @@ Module modWYSIWYG
     Friend NotInheritable Class NativeMethods
         Friend Declare Ansi Function SendMessage Lib "user32" Alias "SendMessageA" (ByVal hWnd As IntPtr, ByVal Msg As UInteger, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
         Friend Declare Ansi Function CreateDC Lib "gdi32" Alias "CreateDCA" (ByVal lpDriverName As String, ByVal lpDeviceName As String, ByVal lpOutput As Integer, ByVal lpInitData As Integer) As Integer
+        Friend Declare Function GlobalFree Lib "kernel32" (ByVal hMem As IntPtr) As IntPtr
 
         Private Sub New()
         End Sub
