@@ -348,7 +348,7 @@ Partial Public Class phoneme
     ''' </summary>
     Public Sub afficherCouleur(Optional ByVal fichier As String = "")
         Dim formatter As New BinaryFormatter
-        Dim oReader As FileStream
+        Dim oReader As FileStream = Nothing
         Dim liste As New List(Of String)
         Dim ouvrir As New System.Windows.Forms.OpenFileDialog()
         Try
@@ -437,6 +437,8 @@ Partial Public Class phoneme
             ' colour string FromHtml cannot parse. Swatches set before the error keep their new
             ' colour.
             MsgBox("Erreur lors du traitement du fichier des couleurs")
+        Finally
+            If oReader IsNot Nothing Then oReader.Close()
         End Try
 
     End Sub

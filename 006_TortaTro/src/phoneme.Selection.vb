@@ -30,7 +30,7 @@ Partial Public Class phoneme
         ' Any failure in the dialog, opening, reading or applying the file ends in one message
         ' box; no exception leaves this method.
         Dim Filename As String
-        Dim fs As FileStream
+        Dim fs As FileStream = Nothing
         Dim bf As New BinaryFormatter
         Dim selection As New List(Of Boolean)
 
@@ -122,6 +122,8 @@ Partial Public Class phoneme
             fs.Close()
         Catch ex As Exception
             MsgBox("Erreur lors du traitement du fichier des couleurs")
+        Finally
+            If fs IsNot Nothing Then fs.Close()
         End Try
     End Sub
 
