@@ -1,0 +1,29 @@
+''' <summary>
+''' Conjugations of the first-group models with a changing stem, and of their subjunctive screens.
+''' </summary>
+Public Class MendsPremierGroupeTests
+
+    <Fact>
+    Public Sub UnVerbeChoisiDansLaListeDeCederPrendAvoir()
+        Run(Sub()
+                Formes.PremierGroupeAutres.Show()
+                Formes.PremierGroupeAutres.BoutonCeder.PerformClick()
+                Attendre()
+                Formes.PremierGroupeEEer.BtnSubjonctif.PerformClick()
+                Attendre()
+                Formes.PremierGroupeAutres.BoutonLever.PerformClick()
+                Attendre()
+                Formes.PremierGroupeEer.Verbes.SelectedItem = "crever*"
+                Attendre()
+                Activer(Formes.PremierGroupeEEer)
+                Activer(Formes.PremierGroupeEEerS)
+                Formes.PremierGroupeEEer.Verbes.SelectedItem = "répéter"
+                Formes.PremierGroupeEEer.PasseCompose.PerformClick()
+                Assert.Contains("j' ai répété", Texte(Formes.PremierGroupeEEer.Conjugaison))
+                Formes.PremierGroupeEEerS.Verbes.SelectedItem = "répéter"
+                Formes.PremierGroupeEEerS.Passe.PerformClick()
+                Assert.Contains("que j' aie répété", Texte(Formes.PremierGroupeEEerS.Conjugaison))
+            End Sub)
+    End Sub
+
+End Class
