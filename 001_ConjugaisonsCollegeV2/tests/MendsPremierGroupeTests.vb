@@ -26,4 +26,22 @@ Public Class MendsPremierGroupeTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub HaleterGardeJeEtSonConditionnelNAPasDeQue()
+        Run(Sub()
+                TrouverVerbeG1("haleter --> acheter")
+                Attendre()
+                Formes.PremierGroupeETerExceptions.present.PerformClick()
+                Assert.Contains("je halète", Texte(Formes.PremierGroupeETerExceptions.Conjugaison))
+                Formes.PremierGroupeETerExceptions.BtnSubjonctif.PerformClick()
+                Attendre()
+                Dim f = Formes.PremierGroupeETerExceptionsS
+                f.present.PerformClick()
+                Assert.Contains("que je halète", Texte(f.Conjugaison))
+                f.presentC.PerformClick()
+                Assert.StartsWith("je halèterais", Texte(f.Conjugaison))
+                Assert.DoesNotContain("que", f.Conjugaison.Text)
+            End Sub)
+    End Sub
+
 End Class
