@@ -44,4 +44,23 @@ Public Class MendsPremierGroupeTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub LeSubjonctifDeProtegerEtDeNettoyer()
+        Run(Sub()
+                TrouverVerbeG1("protéger --> manger")
+                Attendre()
+                Formes.PremierGroupeGer.BtnSubjonctif.PerformClick()
+                Attendre()
+                Formes.PremierGroupeGerS.imparfait.PerformClick()
+                Assert.Contains("que je protégeasse", Texte(Formes.PremierGroupeGerS.Conjugaison))
+
+                TrouverVerbeG1("nettoyer --> nettoyer")
+                Attendre()
+                Formes.PremierGroupeYer.BtnSubjonctif.PerformClick()
+                Attendre()
+                Formes.PremierGroupeYerS.present.PerformClick()
+                Assert.Contains("que nous nettoyions", Texte(Formes.PremierGroupeYerS.Conjugaison))
+            End Sub)
+    End Sub
+
 End Class
