@@ -190,6 +190,18 @@ Public Class InstallerStudysV3SeldetixTests
     End Sub
 
     <Fact>
+    Public Sub MsiAbsentDuServeurNeLaissePasDeFichierDansLeDossierChoisi()
+        Dim voix As String = Path.Combine(accueil, "Voix")
+        Directory.CreateDirectory(voix)
+        Global.InstallerStudysV3Seldetix.My.MySettings.Default("urlFrStu") = serveur.Adresse & "absent/MSSpeech_TTS_fr-FR_Hortense.msi"
+
+        Installer({"CollegeSV", "Word2013", "Automatique", "RechercheInternet"}, {voix}, {"DialogMessage6"})
+
+        Assert.StartsWith("Une erreur est survenue lors du téléchargement", vus.Last())
+        Assert.Empty(Directory.GetFiles(voix))
+    End Sub
+
+    <Fact>
     Public Sub AideOuvreLesQuatreExplications()
         Executer({}, Sub(f)
                          For Each aide As Button In {f.Aide1, f.Aide2, f.Aide3, f.Aide4}
