@@ -23,4 +23,43 @@ Public Class MendsReglagesTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' A colour picker cancelled leaves the swatch as it was, in Preference, Phoneme2 and phoneme;
+    ''' Preference's Cancel leaves the syllable box's setting as it was.
+    ''' </summary>
+    <Fact>
+    Public Sub CouleurAnnuleeEtPreferenceAnnuleeGardentLesReglages()
+        Run(Sub()
+                Dim annulerCouleur = Sub() Repondre(Of Form)(Sub(d) CType(d.CancelButton, Button).PerformClick(), "DialogForm")
+                Repondre(Of Global.TortaTro.Preference)(Sub(f)
+                                                            annulerCouleur()
+                                                            f.CouleurSyllabe1.PerformClick()
+                                                            f.OK_Button.PerformClick()
+                                                        End Sub)
+                Formes.Editeur.BoutonPreferences.PerformClick()
+                Assert.Equal(Color.Blue.ToArgb, Global.TortaTro.Syllabe1Defaut.ToArgb)
+                Repondre(Of Global.TortaTro.Preference)(Sub(f)
+                                                            f.colorierSyl.Checked = True
+                                                            f.Cancel_Button.PerformClick()
+                                                        End Sub)
+                Formes.Editeur.BoutonPreferences.PerformClick()
+                Assert.Equal(0, Global.TortaTro.SyllabeCF)
+
+                Dim avant = {Formes.Phoneme2.CouleurBR.BackColor.ToArgb, Formes.phoneme.CouleurA.BackColor.ToArgb}
+                Repondre(Of Global.TortaTro.Phoneme2)(Sub(f)
+                                                          annulerCouleur()
+                                                          f.CouleurBR.PerformClick()
+                                                          f.Cancel_Button.PerformClick()
+                                                      End Sub)
+                Formes.Editeur.BoutonGroupes.PerformClick()
+                Repondre(Of Global.TortaTro.phoneme)(Sub(f)
+                                                         annulerCouleur()
+                                                         f.CouleurA.PerformClick()
+                                                         f.Cancel_Button.PerformClick()
+                                                     End Sub)
+                Formes.Editeur.BoutonSons.PerformClick()
+                Assert.Equal(avant, {Formes.Phoneme2.CouleurBR.BackColor.ToArgb, Formes.phoneme.CouleurA.BackColor.ToArgb})
+            End Sub)
+    End Sub
+
 End Class
