@@ -62,4 +62,18 @@ Public Class MendsReglagesTests
             End Sub)
     End Sub
 
+    ''' <summary>Replace All after Find Next also replaces the match found and the text before it.</summary>
+    <Fact>
+    Public Sub RemplacerToutApresChercherSuivant()
+        Run(Sub()
+                Texte("un chat et un chien")
+                Formes.Editeur.BoutonRemplacer.PerformClick()
+                Formes.ChercherRemplacerDG.txtSearchWord.Text = "un"
+                Formes.ChercherRemplacerDG.txtSearchReplace.Text = "le"
+                Formes.ChercherRemplacerDG.bttnFindNext.PerformClick()
+                Formes.ChercherRemplacerDG.bttnReplaceAll.PerformClick()
+                Assert.Equal("le chat et le chien", Formes.Editeur.RichTextBox1.Text)
+            End Sub)
+    End Sub
+
 End Class
