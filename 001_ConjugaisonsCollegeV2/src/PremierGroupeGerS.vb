@@ -84,11 +84,7 @@ Public Class PremierGroupeGerS
         Next
 
         For i = 3 To 5
-            If (i = 5) Then
-                i2 = i2 & pro(i) & Chr(9) & radical.Text & term(i) & Chr(13) + Chr(10)
-            Else
-                i2 = i2 & pro(i) & Chr(9) & radical.Text & term(i) & Chr(13) + Chr(10)
-            End If
+            i2 = i2 & pro(i) & Chr(9) & radical.Text & term(i) & Chr(13) + Chr(10)
         Next
 
         Conjugaison.Text = i2
