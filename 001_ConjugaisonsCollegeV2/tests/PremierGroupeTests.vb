@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Conjugations of the first-group models with a changing stem, and of their subjunctive screens.
 ''' </summary>
-Public Class MendsPremierGroupeTests
+Public Class PremierGroupeTests
 
     <Fact>
     Public Sub UnVerbeChoisiDansLaListeDeCederPrendAvoir()

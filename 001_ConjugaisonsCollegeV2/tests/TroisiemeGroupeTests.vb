@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Forms of third-group models that were written wrong.
 ''' </summary>
-Public Class MendsTroisiemeTests
+Public Class TroisiemeGroupeTests
 
     <Fact>
     Public Sub BattreEtConclureAuSubjonctif()

@@ -1,5 +1,5 @@
 ''' <summary>Colouring of sounds, blends and syllables on words that once stopped it or shifted it.</summary>
-Public Class MendsColoriageTests
+Public Class ColoriageTests
 
     ''' <summary>"tous" as the last word has no next word to look at for its silent s.</summary>
     <Fact>

@@ -1,5 +1,5 @@
 ''' <summary>Settings dialogs keep what the user had unless the user changes it.</summary>
-Public Class MendsReglagesTests
+Public Class ReglagesTests
 
     ''' <summary>A background turned off stays off when the voice dialog opens; a click on Oui turns it on.</summary>
     <Fact>
