@@ -9,8 +9,8 @@ Public Class PremierGroupeNS
     ''' </summary>
     Dim peser As Boolean
     ''' <summary>
-    ''' radi1 is the stressed stem, used for je, tu, il and ils. nous and vous always keep
-    ''' radical.Text.
+    ''' radi1 is the stressed stem, used for je, tu, il and ils. nous and vous keep
+    ''' radical.Text, or radi2 in the conditional.
     ''' </summary>
     Dim radi1 As String
     Dim radi2 As String
@@ -270,9 +270,9 @@ Public Class PremierGroupeNS
             If i = 5 Then
                 ecrit = ecrit & pers(i) & Chr(9) & radi1 & term(i) & Chr(13) & Chr(10)
             Else
-                ' nous and vous keep the unaccented radical here too, e.g. céder gives "nous
-                ' céderions".
-                ecrit = ecrit & pers(i) & Chr(9) & radical.Text & term(i) & Chr(13) & Chr(10)
+                ' nous and vous keep the radical of céder ("nous céderions"), but a mute e takes
+                ' its grave accent in every person, e.g. "nous lèverions".
+                ecrit = ecrit & pers(i) & Chr(9) & radi2 & term(i) & Chr(13) & Chr(10)
             End If
         Next
         Conjugaison.Text = ecrit

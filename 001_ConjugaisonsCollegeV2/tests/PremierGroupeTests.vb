@@ -63,4 +63,16 @@ Public Class PremierGroupeTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub LeConditionnelDeLeverGardeLAccentGrave()
+        Run(Sub()
+                TrouverVerbeG1("lever --> chanter")
+                Attendre()
+                Formes.PremierGroupeN.BtnSubjonctif.PerformClick()
+                Attendre()
+                Formes.PremierGroupeNS.presentC.PerformClick()
+                Assert.Contains("nous lèverions", Texte(Formes.PremierGroupeNS.Conjugaison))
+            End Sub)
+    End Sub
+
 End Class
